@@ -1,0 +1,470 @@
+Partial Class frmWiz1
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents btnFinish As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnBack As System.Windows.Forms.Button
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents lblContents As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picCancel As System.Windows.Forms.PictureBox
+    Friend WithEvents picCancelNormal As System.Windows.Forms.PictureBox
+    Friend WithEvents picCancelClick As System.Windows.Forms.PictureBox
+    Friend WithEvents picCancelHover As System.Windows.Forms.PictureBox
+    Friend WithEvents picNextHover As System.Windows.Forms.PictureBox
+    Friend WithEvents picNextClick As System.Windows.Forms.PictureBox
+    Friend WithEvents picNextNormal As System.Windows.Forms.PictureBox
+    Friend WithEvents picNext As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinishHover As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinishDown As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinishNormal As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinish As System.Windows.Forms.PictureBox
+    Friend WithEvents picBackDown As System.Windows.Forms.PictureBox
+    Friend WithEvents picBackHover As System.Windows.Forms.PictureBox
+    Friend WithEvents picBackNormal As System.Windows.Forms.PictureBox
+    Friend WithEvents picBack As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinishDisbled As System.Windows.Forms.PictureBox
+    Friend WithEvents picNextDisabled As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents picBackDisabled As System.Windows.Forms.PictureBox
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmWiz1))
+        Me.btnNext = New System.Windows.Forms.Button
+        Me.btnBack = New System.Windows.Forms.Button
+        Me.btnCancel = New System.Windows.Forms.Button
+        Me.btnFinish = New System.Windows.Forms.Button
+        Me.lblContents = New System.Windows.Forms.Label
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox
+        Me.picCancel = New System.Windows.Forms.PictureBox
+        Me.picCancelNormal = New System.Windows.Forms.PictureBox
+        Me.picCancelClick = New System.Windows.Forms.PictureBox
+        Me.picCancelHover = New System.Windows.Forms.PictureBox
+        Me.picNextHover = New System.Windows.Forms.PictureBox
+        Me.picNextClick = New System.Windows.Forms.PictureBox
+        Me.picNextNormal = New System.Windows.Forms.PictureBox
+        Me.picNext = New System.Windows.Forms.PictureBox
+        Me.picFinishHover = New System.Windows.Forms.PictureBox
+        Me.picFinishDown = New System.Windows.Forms.PictureBox
+        Me.picFinishNormal = New System.Windows.Forms.PictureBox
+        Me.picFinish = New System.Windows.Forms.PictureBox
+        Me.picBackDown = New System.Windows.Forms.PictureBox
+        Me.picBackHover = New System.Windows.Forms.PictureBox
+        Me.picBackNormal = New System.Windows.Forms.PictureBox
+        Me.picBack = New System.Windows.Forms.PictureBox
+        Me.picFinishDisbled = New System.Windows.Forms.PictureBox
+        Me.picNextDisabled = New System.Windows.Forms.PictureBox
+        Me.picBackDisabled = New System.Windows.Forms.PictureBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Panel2.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picCancel, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picCancelNormal, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picCancelClick, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picCancelHover, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picNextHover, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picNextClick, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picNextNormal, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picNext, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFinishHover, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFinishDown, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFinishNormal, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFinish, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picBackDown, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picBackHover, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picBackNormal, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picBack, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFinishDisbled, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picNextDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picBackDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'btnNext
+        '
+        Me.btnNext.BackColor = System.Drawing.Color.AliceBlue
+        Me.btnNext.Location = New System.Drawing.Point(416, 512)
+        Me.btnNext.Name = "btnNext"
+        Me.btnNext.Size = New System.Drawing.Size(75, 32)
+        Me.btnNext.TabIndex = 3
+        Me.btnNext.Text = "&Next >"
+        Me.btnNext.UseVisualStyleBackColor = False
+        '
+        'btnBack
+        '
+        Me.btnBack.BackColor = System.Drawing.Color.AliceBlue
+        Me.btnBack.Location = New System.Drawing.Point(312, 512)
+        Me.btnBack.Name = "btnBack"
+        Me.btnBack.Size = New System.Drawing.Size(75, 32)
+        Me.btnBack.TabIndex = 2
+        Me.btnBack.Text = "< &Back"
+        Me.btnBack.UseVisualStyleBackColor = False
+        '
+        'btnCancel
+        '
+        Me.btnCancel.BackColor = System.Drawing.Color.AliceBlue
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnCancel.ForeColor = System.Drawing.Color.Black
+        Me.btnCancel.Location = New System.Drawing.Point(208, 512)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(75, 32)
+        Me.btnCancel.TabIndex = 1
+        Me.btnCancel.Text = "&Cancel"
+        Me.btnCancel.UseVisualStyleBackColor = False
+        '
+        'btnFinish
+        '
+        Me.btnFinish.BackColor = System.Drawing.Color.AliceBlue
+        Me.btnFinish.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnFinish.Location = New System.Drawing.Point(520, 512)
+        Me.btnFinish.Name = "btnFinish"
+        Me.btnFinish.Size = New System.Drawing.Size(75, 32)
+        Me.btnFinish.TabIndex = 4
+        Me.btnFinish.Text = "&Finish"
+        Me.btnFinish.UseVisualStyleBackColor = False
+        '
+        'lblContents
+        '
+        Me.lblContents.Font = New System.Drawing.Font("Arial", 9.75!)
+        Me.lblContents.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.lblContents.Location = New System.Drawing.Point(176, 96)
+        Me.lblContents.Name = "lblContents"
+        Me.lblContents.Size = New System.Drawing.Size(456, 232)
+        Me.lblContents.TabIndex = 1
+        Me.lblContents.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Panel2
+        '
+        Me.Panel2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(4, Byte), Integer), CType(CType(9, Byte), Integer), CType(CType(15, Byte), Integer))
+        Me.Panel2.Controls.Add(Me.PictureBox1)
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(144, 579)
+        Me.Panel2.TabIndex = 26
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(8, 392)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(132, 117)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 0
+        Me.PictureBox1.TabStop = False
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
+        Me.PictureBox2.Location = New System.Drawing.Point(160, 24)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(352, 24)
+        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox2.TabIndex = 46
+        Me.PictureBox2.TabStop = False
+        '
+        'picCancel
+        '
+        Me.picCancel.Image = CType(resources.GetObject("picCancel.Image"), System.Drawing.Image)
+        Me.picCancel.Location = New System.Drawing.Point(184, 432)
+        Me.picCancel.Name = "picCancel"
+        Me.picCancel.Size = New System.Drawing.Size(75, 35)
+        Me.picCancel.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picCancel.TabIndex = 51
+        Me.picCancel.TabStop = False
+        '
+        'picCancelNormal
+        '
+        Me.picCancelNormal.Image = CType(resources.GetObject("picCancelNormal.Image"), System.Drawing.Image)
+        Me.picCancelNormal.Location = New System.Drawing.Point(208, 360)
+        Me.picCancelNormal.Name = "picCancelNormal"
+        Me.picCancelNormal.Size = New System.Drawing.Size(75, 35)
+        Me.picCancelNormal.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picCancelNormal.TabIndex = 52
+        Me.picCancelNormal.TabStop = False
+        Me.picCancelNormal.Visible = False
+        '
+        'picCancelClick
+        '
+        Me.picCancelClick.Image = CType(resources.GetObject("picCancelClick.Image"), System.Drawing.Image)
+        Me.picCancelClick.Location = New System.Drawing.Point(208, 328)
+        Me.picCancelClick.Name = "picCancelClick"
+        Me.picCancelClick.Size = New System.Drawing.Size(75, 35)
+        Me.picCancelClick.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picCancelClick.TabIndex = 53
+        Me.picCancelClick.TabStop = False
+        Me.picCancelClick.Visible = False
+        '
+        'picCancelHover
+        '
+        Me.picCancelHover.Image = CType(resources.GetObject("picCancelHover.Image"), System.Drawing.Image)
+        Me.picCancelHover.Location = New System.Drawing.Point(208, 296)
+        Me.picCancelHover.Name = "picCancelHover"
+        Me.picCancelHover.Size = New System.Drawing.Size(75, 35)
+        Me.picCancelHover.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picCancelHover.TabIndex = 54
+        Me.picCancelHover.TabStop = False
+        Me.picCancelHover.Visible = False
+        '
+        'picNextHover
+        '
+        Me.picNextHover.Image = CType(resources.GetObject("picNextHover.Image"), System.Drawing.Image)
+        Me.picNextHover.Location = New System.Drawing.Point(416, 304)
+        Me.picNextHover.Name = "picNextHover"
+        Me.picNextHover.Size = New System.Drawing.Size(75, 35)
+        Me.picNextHover.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picNextHover.TabIndex = 58
+        Me.picNextHover.TabStop = False
+        Me.picNextHover.Visible = False
+        '
+        'picNextClick
+        '
+        Me.picNextClick.Image = CType(resources.GetObject("picNextClick.Image"), System.Drawing.Image)
+        Me.picNextClick.Location = New System.Drawing.Point(416, 336)
+        Me.picNextClick.Name = "picNextClick"
+        Me.picNextClick.Size = New System.Drawing.Size(75, 35)
+        Me.picNextClick.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picNextClick.TabIndex = 57
+        Me.picNextClick.TabStop = False
+        Me.picNextClick.Visible = False
+        '
+        'picNextNormal
+        '
+        Me.picNextNormal.Image = CType(resources.GetObject("picNextNormal.Image"), System.Drawing.Image)
+        Me.picNextNormal.Location = New System.Drawing.Point(416, 368)
+        Me.picNextNormal.Name = "picNextNormal"
+        Me.picNextNormal.Size = New System.Drawing.Size(75, 35)
+        Me.picNextNormal.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picNextNormal.TabIndex = 56
+        Me.picNextNormal.TabStop = False
+        Me.picNextNormal.Visible = False
+        '
+        'picNext
+        '
+        Me.picNext.Image = CType(resources.GetObject("picNext.Image"), System.Drawing.Image)
+        Me.picNext.Location = New System.Drawing.Point(416, 432)
+        Me.picNext.Name = "picNext"
+        Me.picNext.Size = New System.Drawing.Size(75, 35)
+        Me.picNext.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picNext.TabIndex = 55
+        Me.picNext.TabStop = False
+        '
+        'picFinishHover
+        '
+        Me.picFinishHover.Image = CType(resources.GetObject("picFinishHover.Image"), System.Drawing.Image)
+        Me.picFinishHover.Location = New System.Drawing.Point(520, 304)
+        Me.picFinishHover.Name = "picFinishHover"
+        Me.picFinishHover.Size = New System.Drawing.Size(75, 35)
+        Me.picFinishHover.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picFinishHover.TabIndex = 63
+        Me.picFinishHover.TabStop = False
+        Me.picFinishHover.Visible = False
+        '
+        'picFinishDown
+        '
+        Me.picFinishDown.Image = CType(resources.GetObject("picFinishDown.Image"), System.Drawing.Image)
+        Me.picFinishDown.Location = New System.Drawing.Point(520, 336)
+        Me.picFinishDown.Name = "picFinishDown"
+        Me.picFinishDown.Size = New System.Drawing.Size(75, 35)
+        Me.picFinishDown.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picFinishDown.TabIndex = 62
+        Me.picFinishDown.TabStop = False
+        Me.picFinishDown.Visible = False
+        '
+        'picFinishNormal
+        '
+        Me.picFinishNormal.Image = CType(resources.GetObject("picFinishNormal.Image"), System.Drawing.Image)
+        Me.picFinishNormal.Location = New System.Drawing.Point(520, 368)
+        Me.picFinishNormal.Name = "picFinishNormal"
+        Me.picFinishNormal.Size = New System.Drawing.Size(75, 35)
+        Me.picFinishNormal.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picFinishNormal.TabIndex = 61
+        Me.picFinishNormal.TabStop = False
+        Me.picFinishNormal.Visible = False
+        '
+        'picFinish
+        '
+        Me.picFinish.Image = CType(resources.GetObject("picFinish.Image"), System.Drawing.Image)
+        Me.picFinish.Location = New System.Drawing.Point(560, 432)
+        Me.picFinish.Name = "picFinish"
+        Me.picFinish.Size = New System.Drawing.Size(75, 35)
+        Me.picFinish.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picFinish.TabIndex = 60
+        Me.picFinish.TabStop = False
+        '
+        'picBackDown
+        '
+        Me.picBackDown.Image = CType(resources.GetObject("picBackDown.Image"), System.Drawing.Image)
+        Me.picBackDown.Location = New System.Drawing.Point(308, 328)
+        Me.picBackDown.Name = "picBackDown"
+        Me.picBackDown.Size = New System.Drawing.Size(75, 35)
+        Me.picBackDown.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picBackDown.TabIndex = 69
+        Me.picBackDown.TabStop = False
+        Me.picBackDown.Visible = False
+        '
+        'picBackHover
+        '
+        Me.picBackHover.Image = CType(resources.GetObject("picBackHover.Image"), System.Drawing.Image)
+        Me.picBackHover.Location = New System.Drawing.Point(308, 296)
+        Me.picBackHover.Name = "picBackHover"
+        Me.picBackHover.Size = New System.Drawing.Size(75, 35)
+        Me.picBackHover.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picBackHover.TabIndex = 68
+        Me.picBackHover.TabStop = False
+        Me.picBackHover.Visible = False
+        '
+        'picBackNormal
+        '
+        Me.picBackNormal.Image = CType(resources.GetObject("picBackNormal.Image"), System.Drawing.Image)
+        Me.picBackNormal.Location = New System.Drawing.Point(308, 360)
+        Me.picBackNormal.Name = "picBackNormal"
+        Me.picBackNormal.Size = New System.Drawing.Size(75, 35)
+        Me.picBackNormal.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picBackNormal.TabIndex = 67
+        Me.picBackNormal.TabStop = False
+        Me.picBackNormal.Visible = False
+        '
+        'picBack
+        '
+        Me.picBack.Image = CType(resources.GetObject("picBack.Image"), System.Drawing.Image)
+        Me.picBack.Location = New System.Drawing.Point(312, 432)
+        Me.picBack.Name = "picBack"
+        Me.picBack.Size = New System.Drawing.Size(75, 35)
+        Me.picBack.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picBack.TabIndex = 66
+        Me.picBack.TabStop = False
+        '
+        'picFinishDisbled
+        '
+        Me.picFinishDisbled.Image = CType(resources.GetObject("picFinishDisbled.Image"), System.Drawing.Image)
+        Me.picFinishDisbled.Location = New System.Drawing.Point(520, 272)
+        Me.picFinishDisbled.Name = "picFinishDisbled"
+        Me.picFinishDisbled.Size = New System.Drawing.Size(75, 35)
+        Me.picFinishDisbled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picFinishDisbled.TabIndex = 82
+        Me.picFinishDisbled.TabStop = False
+        Me.picFinishDisbled.Visible = False
+        '
+        'picNextDisabled
+        '
+        Me.picNextDisabled.Image = CType(resources.GetObject("picNextDisabled.Image"), System.Drawing.Image)
+        Me.picNextDisabled.Location = New System.Drawing.Point(416, 272)
+        Me.picNextDisabled.Name = "picNextDisabled"
+        Me.picNextDisabled.Size = New System.Drawing.Size(75, 35)
+        Me.picNextDisabled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picNextDisabled.TabIndex = 81
+        Me.picNextDisabled.TabStop = False
+        Me.picNextDisabled.Visible = False
+        '
+        'picBackDisabled
+        '
+        Me.picBackDisabled.Image = CType(resources.GetObject("picBackDisabled.Image"), System.Drawing.Image)
+        Me.picBackDisabled.Location = New System.Drawing.Point(304, 264)
+        Me.picBackDisabled.Name = "picBackDisabled"
+        Me.picBackDisabled.Size = New System.Drawing.Size(75, 35)
+        Me.picBackDisabled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picBackDisabled.TabIndex = 80
+        Me.picBackDisabled.TabStop = False
+        Me.picBackDisabled.Visible = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.Label1.Location = New System.Drawing.Point(176, 347)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(311, 18)
+        Me.Label1.TabIndex = 83
+        Me.Label1.Text = "This should only take a minute to complete..."
+        '
+        'frmWiz1
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(690, 504)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.picFinishDisbled)
+        Me.Controls.Add(Me.picNextDisabled)
+        Me.Controls.Add(Me.picBackDisabled)
+        Me.Controls.Add(Me.picBackDown)
+        Me.Controls.Add(Me.picBackHover)
+        Me.Controls.Add(Me.picBackNormal)
+        Me.Controls.Add(Me.picBack)
+        Me.Controls.Add(Me.picFinishHover)
+        Me.Controls.Add(Me.picFinishDown)
+        Me.Controls.Add(Me.picFinishNormal)
+        Me.Controls.Add(Me.picFinish)
+        Me.Controls.Add(Me.picNextHover)
+        Me.Controls.Add(Me.picNextClick)
+        Me.Controls.Add(Me.picNextNormal)
+        Me.Controls.Add(Me.picNext)
+        Me.Controls.Add(Me.picCancelHover)
+        Me.Controls.Add(Me.picCancelClick)
+        Me.Controls.Add(Me.picCancelNormal)
+        Me.Controls.Add(Me.picCancel)
+        Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.btnBack)
+        Me.Controls.Add(Me.btnCancel)
+        Me.Controls.Add(Me.btnFinish)
+        Me.Controls.Add(Me.btnNext)
+        Me.Controls.Add(Me.lblContents)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.Name = "frmWiz1"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Velriren configuration wizard  (1 of 3)"
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picCancel, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picCancelNormal, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picCancelClick, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picCancelHover, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picNextHover, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picNextClick, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picNextNormal, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picNext, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picFinishHover, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picFinishDown, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picFinishNormal, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picFinish, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picBackDown, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picBackHover, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picBackNormal, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picBack, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picFinishDisbled, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picNextDisabled, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picBackDisabled, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class
