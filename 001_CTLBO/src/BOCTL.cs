@@ -157,7 +157,15 @@ namespace CTLBO
             MouseMove,
             GameAccepted,
             GameDeclined,
-            Deleted
+            Deleted,
+            // The names the row controls raise, each joined to the event it stands for.
+            DblClick = DoubleClick,
+            Delete = Deleted,
+            AcceptGameInvitation = GameAccepted,
+            RejectGameInvitation = GameDeclined,
+            SingleClicked = Click,
+            DoubleClicked = DoubleClick,
+            btnDeletedClicked = Deleted
         }
 
         // Event declarations
