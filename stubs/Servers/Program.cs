@@ -41,7 +41,9 @@ namespace Servers
             {
                 try
                 {
-                    string[] request = ReadLine(stream).Split(' ');
+                    string line = ReadLine(stream);
+                    if (line == "") return; // a connection that only checks the port
+                    string[] request = line.Split(' ');
                     string method = request[0], path = request[1];
                     if (path.StartsWith("http://")) path = new Uri(path).AbsolutePath;
                     int length = -1;
@@ -94,7 +96,7 @@ namespace Servers
             var line = new StringBuilder();
             for (int b; (b = stream.ReadByte()) != '\n';)
             {
-                if (b < 0) throw new IOException("connection closed");
+                if (b < 0) break;
                 if (b != '\r') line.Append((char)b);
             }
             return line.ToString();
