@@ -18,6 +18,15 @@ export http_proxy="http://127.0.0.1:$port/" MONO_IOMAP=all HOME="$scratch/home"
 export LD_LIBRARY_PATH="$PWD/build/native${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 status=0
 for tests in build/*.Tests/*.Tests.dll; do
-  mono "$runner" "$tests" -parallel none -noappdomain || status=1
+  # Under Mono, WinForms objects finalized after the run, when its X11 driver is gone, can fail or
+  # hang the runner's exit; so each run is judged from the report xunit writes when its tests end.
+  report="$scratch/$(basename "$tests").xml"
+  timeout -s KILL 900 mono "$runner" "$tests" -parallel none -noappdomain -xml "$report" &
+  run=$!
+  while kill -0 $run 2>/dev/null && [ ! -s "$report" ]; do sleep 1; done
+  for i in 1 2 3 4 5; do kill -0 $run 2>/dev/null && sleep 1; done
+  kill -9 $run 2>/dev/null || true
+  wait $run 2>/dev/null || true
+  grep -q '<assembly ' "$report" 2>/dev/null && ! grep -qE ' (failed|errors)="[1-9]' "$report" || status=1
 done
 exit $status

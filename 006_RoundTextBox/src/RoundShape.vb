@@ -9,7 +9,7 @@ Public Class RoundShape
 
     Public Sub New()
         MyBase.New()
-        Me.SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer, True)
+        Me.SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.AllPaintingInWmPaint, True)
         Me.Padding = New System.Windows.Forms.Padding(6, 4, 6, 4)
     End Sub
 

@@ -145,10 +145,12 @@ Public Class Config
     End Sub
 
     Private Shared Function SetDefaults() As Boolean
-        Dim F As New frmWiz1
-        If F.ShowDialog = DialogResult.OK Then
-            Return True
-        End If
+        ' Disposed here: under Mono a dialog left to the finalizer hangs the program's exit.
+        Using F As New frmWiz1
+            If F.ShowDialog = DialogResult.OK Then
+                Return True
+            End If
+        End Using
         Return False
     End Function
 

@@ -75,4 +75,12 @@ Public Class frmPleaseWait
     Private Sub mnuIconExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIconExit.Click
         Close()
     End Sub
+
+    ''' <summary>
+    ''' Takes the icon out of the tray while the window system is still there; under Mono a tray icon
+    ''' left to the finalizer fails the exit.
+    ''' </summary>
+    Private Sub frmPleaseWait_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        NotifyIcon1.Dispose()
+    End Sub
 End Class

@@ -21,58 +21,62 @@ Public Class RowControlTests
 
     <Fact>
     Public Sub EMailRowRaisesClickDoubleClickAndDeleteWithItsID()
-        Dim row As New ctlMail.ctlEMail
-        row.CreateHeader(HeaderRow("Hello"))
-        Dim events As New Raised
-        events.Listen(row)
+        Using row As New ctlMail.ctlEMail
+            row.CreateHeader(HeaderRow("Hello"))
+            Dim events As New Raised
+            events.Listen(row)
 
-        Fire.Raise(row, "Click")
-        Fire.Raise(Fire.Member(row, "lblSubject"), "DoubleClick")
-        Fire.Raise(Fire.Member(row, "btnDelete"), "Click")
+            Fire.Raise(row, "Click")
+            Fire.Raise(Fire.Member(row, "lblSubject"), "DoubleClick")
+            Fire.Raise(Fire.Member(row, "btnDelete"), "Click")
 
-        Assert.Equal("Hello", Fire.Member(row, "lblSubject").Text)
-        Assert.Equal(New String() {"Click 42", "DoubleClick 42", "Deleted 42"}, events.Names.ToArray())
+            Assert.Equal("Hello", Fire.Member(row, "lblSubject").Text)
+            Assert.Equal(New String() {"Click 42", "DoubleClick 42", "Deleted 42"}, events.Names.ToArray())
+        End Using
     End Sub
 
     <Fact>
     Public Sub SelectingAnEMailRowSwapsItsBackgroundImage()
-        Dim row As New ctlMail.ctlEMail
-        row.IsSelected = True
-        Dim selected As Image = row.BackgroundImage
-        row.IsSelected = False
+        Using row As New ctlMail.ctlEMail
+            row.IsSelected = True
+            Dim selected As Image = row.BackgroundImage
+            row.IsSelected = False
 
-        Assert.NotNull(selected)
-        Assert.NotSame(selected, row.BackgroundImage)
+            Assert.NotNull(selected)
+            Assert.NotSame(selected, row.BackgroundImage)
+        End Using
     End Sub
 
     <Fact>
     Public Sub GameRowShowsTheInvitationAndRaisesAcceptAndDecline()
-        Dim row As New ctlGame.ctlGame
-        row.CreateHeader(HeaderRow("NewGameInvitation:alice~pc1~Chess~you, bob"))
-        Dim events As New Raised
-        events.Listen(row)
+        Using row As New ctlGame.ctlGame
+            row.CreateHeader(HeaderRow("NewGameInvitation:alice~pc1~Chess~you, bob"))
+            Dim events As New Raised
+            events.Listen(row)
 
-        Fire.Raise(Fire.Member(row, "picOK"), "Click")
-        Fire.Raise(Fire.Member(row, "picCancel"), "Click")
+            Fire.Raise(Fire.Member(row, "picOK"), "Click")
+            Fire.Raise(Fire.Member(row, "picCancel"), "Click")
 
-        Assert.Equal("alice is inviting you, bob to play chess", Fire.Member(row, "lblSubject").Text)
-        Assert.Equal(New String() {"GameAccepted 42", "GameDeclined 42"}, events.Names.ToArray())
+            Assert.Equal("alice is inviting you, bob to play chess", Fire.Member(row, "lblSubject").Text)
+            Assert.Equal(New String() {"GameAccepted 42", "GameDeclined 42"}, events.Names.ToArray())
+        End Using
     End Sub
 
     <Fact>
     Public Sub VoiceRowRaisesClickDoubleClickAndDeleteWithItsID()
-        Dim row As New ctlSvMS.ctlSvMS
-        row.CreateHeader(HeaderRow("Voice message"))
-        Dim events As New Raised
-        events.Listen(row)
+        Using row As New ctlSvMS.ctlSvMS
+            row.CreateHeader(HeaderRow("Voice message"))
+            Dim events As New Raised
+            events.Listen(row)
 
-        Fire.Raise(Fire.Member(row, "lblSender"), "Click")
-        Fire.Raise(row, "DoubleClick")
-        Fire.Raise(Fire.Member(row, "btnDelete"), "Click")
+            Fire.Raise(Fire.Member(row, "lblSender"), "Click")
+            Fire.Raise(row, "DoubleClick")
+            Fire.Raise(Fire.Member(row, "btnDelete"), "Click")
 
-        Assert.Equal("file.wav", row.AdditionalData)
-        Assert.Equal(New String() {"Click 42", "DoubleClick 42"}, events.Names.Take(2).ToArray())
-        Assert.Contains("Deleted 42", events.Names)
+            Assert.Equal("file.wav", row.AdditionalData)
+            Assert.Equal(New String() {"Click 42", "DoubleClick 42"}, events.Names.Take(2).ToArray())
+            Assert.Contains("Deleted 42", events.Names)
+        End Using
     End Sub
 End Class
 
@@ -80,31 +84,34 @@ Public Class RoundTextBoxTests
 
     <Fact>
     Public Sub TextBoxesPassTextAndKeyEventsFromTheirInnerBox()
-        Dim box As New RoundTextBox.RoundTextBox
-        Dim rich As New RoundTextBox.RoundTextBoxEx
-        Dim keys As New List(Of String)
-        AddHandler box.KeyUp, Sub(sender, e) keys.Add("up " & e.KeyCode.ToString() & " " & (sender Is box.txt))
-        AddHandler rich.KeyDown, Sub(sender, e) keys.Add("down " & e.KeyCode.ToString() & " " & (sender Is rich.txt))
+        Using box As New RoundTextBox.RoundTextBox
+            Using rich As New RoundTextBox.RoundTextBoxEx
+                Dim keys As New List(Of String)
+                AddHandler box.KeyUp, Sub(sender, e) keys.Add("up " & e.KeyCode.ToString() & " " & (sender Is box.txt))
+                AddHandler rich.KeyDown, Sub(sender, e) keys.Add("down " & e.KeyCode.ToString() & " " & (sender Is rich.txt))
 
-        box.Text = "alice"
-        rich.txt.Text = "hello"
-        Fire.Raise(box.txt, "KeyUp", New KeyEventArgs(Windows.Forms.Keys.A))
-        Fire.Raise(rich.txt, "KeyDown", New KeyEventArgs(Windows.Forms.Keys.F2))
+                box.Text = "alice"
+                rich.txt.Text = "hello"
+                Fire.Raise(box.txt, "KeyUp", New KeyEventArgs(Windows.Forms.Keys.A))
+                Fire.Raise(rich.txt, "KeyDown", New KeyEventArgs(Windows.Forms.Keys.F2))
 
-        Assert.Equal("alice", box.txt.Text)
-        Assert.Equal("hello", rich.Text)
-        Assert.Equal(New String() {"up A True", "down F2 True"}, keys.ToArray())
+                Assert.Equal("alice", box.txt.Text)
+                Assert.Equal("hello", rich.Text)
+                Assert.Equal(New String() {"up A True", "down F2 True"}, keys.ToArray())
+            End Using
+        End Using
     End Sub
 
     <Fact>
     Public Sub ListBoxRaisesSelectedIndexChangedFromItsInnerList()
-        Dim list As New RoundTextBox.RoundListBox
-        Dim changed As Object = Nothing
-        AddHandler list.SelectedIndexChanged, Sub(sender, e) changed = sender
-        list.lst.Items.AddRange(New Object() {"one", "two"})
+        Using list As New RoundTextBox.RoundListBox
+            Dim changed As Object = Nothing
+            AddHandler list.SelectedIndexChanged, Sub(sender, e) changed = sender
+            list.lst.Items.AddRange(New Object() {"one", "two"})
 
-        list.lst.SelectedIndex = 1
+            list.lst.SelectedIndex = 1
 
-        Assert.Same(list.lst, changed)
+            Assert.Same(list.lst, changed)
+        End Using
     End Sub
 End Class

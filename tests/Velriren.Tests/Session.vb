@@ -12,9 +12,16 @@ Module Session
         Return mdlHelper.MessagesServer()
     End Function
 
-    Public Function NewUser(ByVal prefix As String) As String
+    ''' <summary>
+    ''' A user name not used before in this run.
+    ''' </summary>
+    Public Function FreshName(ByVal prefix As String) As String
         Counter += 1
-        Dim name As String = prefix & Counter
+        Return prefix & Counter
+    End Function
+
+    Public Function NewUser(ByVal prefix As String) As String
+        Dim name As String = FreshName(prefix)
         Dim reason As String = ""
         Assert.True(Server().RegisterNewUser(name, "pass" & name, name & "pc", 3, "First", "Last", reason), reason)
         Return name
