@@ -74,7 +74,7 @@ Public Class frmNewMessage
 
         For i = 0 To Me.lvFiles.lst.Items.Count - 1
             Dim up As New clsUploader
-            Dim arr() As String = lvFiles.lst.Items(i).Text.Split("\")
+            Dim arr() As String = lvFiles.lst.Items(i).Text.Split(IO.Path.DirectorySeparatorChar)
             ' The server name is the machine name, then the current ticks, then the file name,
             ' which keeps names from different machines and times apart.
             Dim NewName As String = System.Environment.MachineName & Now.Ticks & arr(arr.Length - 1)

@@ -117,6 +117,7 @@ namespace Servers
                     w.WriteStartElement("soap", "Fault", EnvelopeNamespace);
                     w.WriteElementString("faultcode", "soap:Server");
                     w.WriteElementString("faultstring", fault.Message);
+                    w.WriteElementString("detail", ""); // without it, a fault reads as a header fault
                     w.WriteEndElement();
                 }));
             }

@@ -8,7 +8,7 @@ Public Class UiScript
 
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
-    Private ReadOnly Steps As New Dictionary(Of Type, Action(Of Form))
+    Private ReadOnly Steps As New Dictionary(Of String, Action(Of Form))
     Private ReadOnly Seen As New List(Of Form)
     Private WithEvents Ticker As New Timer With {.Interval = 50}
 
@@ -20,7 +20,15 @@ Public Class UiScript
     ''' What to do, once, with each window of type T that is shown.
     ''' </summary>
     Public Sub OnOpen(Of T As Form)(ByVal [step] As Action(Of T))
-        Steps(GetType(T)) = Sub(f) [step](CType(f, T))
+        Steps(GetType(T).Name) = Sub(f) [step](CType(f, T))
+    End Sub
+
+    ''' <summary>
+    ''' The same for a window of the framework's own, known only by its type's name, such as Mono's
+    ''' file dialog window, "DialogForm".
+    ''' </summary>
+    Public Sub OnOpen(ByVal typeName As String, ByVal [step] As Action(Of Form))
+        Steps(typeName) = [step]
     End Sub
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
@@ -32,16 +40,23 @@ Public Class UiScript
                 Dim buttons As Button() = CType(Field(f, "buttons"), Button()).Where(Function(b) b IsNot Nothing).ToArray()
                 Dim choice As Button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString()), buttons(0))
                 f.BeginInvoke(New Action(AddressOf choice.PerformClick))
-            ElseIf Steps.ContainsKey(f.GetType()) Then
+            ElseIf Steps.ContainsKey(f.GetType().Name) Then
                 Seen.Add(f)
-                Dim [step] As Action(Of Form) = Steps(f.GetType())
+                Dim [step] As Action(Of Form) = Steps(f.GetType().Name)
                 f.BeginInvoke(New Action(Sub() [step](f)))
             End If
         Next
     End Sub
 
-    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
-        Return owner.GetType().GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(owner)
+    ''' <summary>
+    ''' A private field of the framework's, declared by the owner's type or one of its bases.
+    ''' </summary>
+    Public Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Dim type As Type = owner.GetType()
+        Do Until type.GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) IsNot Nothing
+            type = type.BaseType
+        Loop
+        Return type.GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(owner)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
