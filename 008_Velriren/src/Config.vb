@@ -32,8 +32,9 @@ Public Class Config
         Try
             Dim reg As Microsoft.Win32.RegistryKey
             ' Any registry failure is ignored, so AutoStartWithWindows can still read the old
-            ' state after a set.
-            reg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            ' state after a set. CreateSubKey opens the Run key, or makes it where it is missing,
+            ' as in Mono's registry.
+            reg = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
             reg.SetValue(name, path)
         Catch ex As Exception
         End Try
