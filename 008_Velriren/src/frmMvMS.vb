@@ -13,7 +13,7 @@ Public Class frmMvMS
         Dim dlg As New frmUsers
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' If user selected 
-            selectedUser = dlg.SelectedUser
+            selectedUser = dlg.SelectedUser.Split(";"c)(0)
             ' Start working : Start a recording 
             RecorderObj = New Rec.clsRecorder
             StartTime = Now
