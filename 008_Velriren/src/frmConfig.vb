@@ -59,6 +59,8 @@ Public Class frmConfig
         td.Start()
         Dim f As New frmSetPW
         f.ShowDialog()
+        ' Disposed here: under Mono a dialog left to the finalizer crashes the program.
+        f.Dispose()
         ' ShowDialog blocks until the password dialog closes, so the field is reloaded from Config
         ' afterwards to show a new password.
         txtPW.Text = Config.Password

@@ -291,8 +291,7 @@ Public Class frmGames
     End Sub
 
     Private Sub TransmitGameMessage(ByVal msg As String, ByVal sender As String) Handles ActiveGame.NotifyEventAllPlayers
-        ' Addressed to the local user name with an empty device field.
-        SendGameMessage(msg, Config.Username)
+        SendGameMessage(msg)
     End Sub
     Private Function SendGameMessage(ByVal msg As String, ByVal player As String, Optional ByVal device As String = "") As Boolean
         Dim aHeadersOut(0) As String

@@ -48,6 +48,8 @@ Public Class frmWiz1
         ' again below when page 2 returns.
         Me.Visible = False
         Dim res As DialogResult = nextForm.ShowDialog()
+        ' Disposed here: under Mono a dialog left to the finalizer crashes the program.
+        nextForm.Dispose()
         ' Any result except No is handed on to this page's own caller. When this page is shown
         ' modally, setting DialogResult also closes it. No leaves this page open.
         If res <> DialogResult.No Then Me.DialogResult = res

@@ -56,38 +56,41 @@ Public Class EMailTests
         Dim id As Long = Server().SendMessage(MessageTypeEnum.Email, reader, "Meeting", writer, New String() {"See you at ten"}, New String() {"agenda.txt;" & fileId & "@"}, Now.AddDays(1), 1)
         Server().AttachFilesToMessage(New String() {fileId}, id, "")
         Dim main As frmMain = OpenInbox(reader)
-        WaitFor(Function() main.pnlInbox.Controls.Count = 1)
-        Dim saveAs As String = IO.Path.Combine(IO.Path.GetTempPath(), FreshName("saved") & ".txt")
+        Try
+            WaitFor(Function() main.pnlInbox.Controls.Count = 1)
+            Dim saveAs As String = IO.Path.Combine(IO.Path.GetTempPath(), FreshName("saved") & ".txt")
 
-        Using ui As New UiScript
-            Fire.Raise(main.pnlInbox.Controls(0), "DoubleClick")
-            Dim read As frmRecMessage = Application.OpenForms.OfType(Of frmRecMessage)().Single()
-            Assert.Equal(New String() {"Meeting", writer, "See you at ten"}, New String() {read.Subject, read.Sender, read.Body})
-            Assert.Equal("agenda", IO.File.ReadAllText(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Velriren", fileId)))
-            ui.OnOpen("DialogForm", Sub(f)
-                                        CType(UiScript.Field(read.SaveFileDialog1, "fileNameComboBox"), ComboBox).Text = saveAs
-                                        CType(UiScript.Field(read.SaveFileDialog1, "openSaveButton"), Button).PerformClick()
-                                    End Sub)
-            read.lvFiles.lst.Items(0).Selected = True
-            read.cmSaveSaveAs.PerformClick()
-            ui.OnOpen(Of frmNewMessage)(Sub(reply)
-                                            Assert.Equal(writer, reply.txtTo.Text)
-                                            Fire.Raise(reply.picSend, "Click")
+            Using ui As New UiScript
+                Fire.Raise(main.pnlInbox.Controls(0), "DoubleClick")
+                Dim read As frmRecMessage = Application.OpenForms.OfType(Of frmRecMessage)().Single()
+                Assert.Equal(New String() {"Meeting", writer, "See you at ten"}, New String() {read.Subject, read.Sender, read.Body})
+                Assert.Equal("agenda", IO.File.ReadAllText(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Velriren", fileId)))
+                ui.OnOpen("DialogForm", Sub(f)
+                                            CType(UiScript.Field(read.SaveFileDialog1, "fileNameComboBox"), ComboBox).Text = saveAs
+                                            CType(UiScript.Field(read.SaveFileDialog1, "openSaveButton"), Button).PerformClick()
                                         End Sub)
-            Fire.Raise(read.picReply, "Click")
+                read.lvFiles.lst.Items(0).Selected = True
+                read.cmSaveSaveAs.PerformClick()
+                ui.OnOpen(Of frmNewMessage)(Sub(reply)
+                                                Assert.Equal(writer, reply.txtTo.Text)
+                                                Fire.Raise(reply.picSend, "Click")
+                                            End Sub)
+                Fire.Raise(read.picReply, "Click")
 
-            Fire.Raise(main.pnlInbox.Controls(0), "DoubleClick")
-            Dim again As frmRecMessage = Application.OpenForms.OfType(Of frmRecMessage)().Single()
-            ui.OnOpen(Of frmNewMessage)(Sub(forward)
-                                            forward.txtTo.Text = third & ";"
-                                            Fire.Raise(forward.picSend, "Click")
-                                        End Sub)
-            Fire.Raise(again.picFwd, "Click")
-        End Using
+                Fire.Raise(main.pnlInbox.Controls(0), "DoubleClick")
+                Dim again As frmRecMessage = Application.OpenForms.OfType(Of frmRecMessage)().Single()
+                ui.OnOpen(Of frmNewMessage)(Sub(forward)
+                                                forward.txtTo.Text = third & ";"
+                                                Fire.Raise(forward.picSend, "Click")
+                                            End Sub)
+                Fire.Raise(again.picFwd, "Click")
+            End Using
 
-        Assert.Equal("agenda", IO.File.ReadAllText(saveAs))
-        Assert.Equal("Re: Meeting", Inbox(writer).Single()("Subject"))
-        Assert.Equal("Fwd: Meeting", Inbox(third).Single()("Subject"))
-        main.Close()
+            Assert.Equal("agenda", IO.File.ReadAllText(saveAs))
+            Assert.Equal("Re: Meeting", Inbox(writer).Single()("Subject"))
+            Assert.Equal("Fwd: Meeting", Inbox(third).Single()("Subject"))
+        Finally
+            main.Close()
+        End Try
     End Sub
 End Class

@@ -49,7 +49,8 @@ Module Session
     End Sub
 
     ''' <summary>
-    ''' Opens the main window signed in as this user, polling every 300 ms.
+    ''' Opens the main window signed in as this user, polling every 300 ms. Tests close it in a
+    ''' Finally, so that a failed test leaves no window polling as the next test's user.
     ''' </summary>
     Public Function OpenInbox(ByVal name As String) As frmMain
         SignIn(name)

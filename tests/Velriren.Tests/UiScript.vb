@@ -59,7 +59,20 @@ Public Class UiScript
         Return type.GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(owner)
     End Function
 
+    ''' <summary>
+    ''' Ends the script, then lets the finalizers of the windows it drove run while this thread
+    ''' still pumps messages: under Mono a dialog the program left undisposed fails there, in the
+    ''' test that used it, rather than at some later collection.
+    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Dispose()
+        GC.Collect()
+        Dim done As Boolean = False
+        Dim waiter As New Threading.Thread(Sub()
+                                               GC.WaitForPendingFinalizers()
+                                               done = True
+                                           End Sub)
+        waiter.Start()
+        WaitFor(Function() done)
     End Sub
 End Class

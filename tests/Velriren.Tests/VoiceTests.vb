@@ -24,11 +24,14 @@ Public Class VoiceTests
         Assert.Equal(New String() {"SvMS", speaker}, New String() {CStr(sent("MessageType")), CStr(sent("Sender"))})
 
         Dim main As frmMain = OpenInbox(hearer)
-        WaitFor(Function() main.pnlInbox.Controls.Count = 1)
-        Fire.Raise(main.pnlInbox.Controls(0), "DoubleClick")
+        Try
+            WaitFor(Function() main.pnlInbox.Controls.Count = 1)
+            Fire.Raise(main.pnlInbox.Controls(0), "DoubleClick")
 
-        Dim played As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Velriren", CStr(sent("AdditionalData")))
-        Assert.Equal("RIFF", System.Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(played), 0, 4))
-        main.Close()
+            Dim played As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Velriren", CStr(sent("AdditionalData")))
+            Assert.Equal("RIFF", System.Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(played), 0, 4))
+        Finally
+            main.Close()
+        End Try
     End Sub
 End Class

@@ -1,0 +1,115 @@
+Imports Velriren
+Imports Velriren.GLServer
+
+Public Class GamesTests
+
+    Private Const Game As String = "Noughts and Crosses"
+
+    Private Shared Function GamesFolder() As String
+        Return IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Velriren", "games")
+    End Function
+
+    <Fact>
+    Public Sub InstallingAGameShowsItsPropertiesAndDownloadsItFromTheGamesServer()
+        SignIn(NewUser("installer"))
+        IO.Directory.CreateDirectory(GamesFolder())
+        IO.File.Delete(IO.Path.Combine(GamesFolder(), "Noughts.dll"))
+        Dim properties As New List(Of String)
+        Using ui As New UiScript
+            ui.OnOpen(Of frmInstallGames)(Sub(f)
+                                              f.lstGames.lst.SelectedIndex = f.lstGames.lst.Items.IndexOf(Game)
+                                              properties.AddRange(f.lstProp.lst.Items.Cast(Of String)())
+                                              Fire.Raise(f.picInstall, "Click")
+                                          End Sub)
+            Using install As New frmInstallGames
+                install.ShowDialog()
+            End Using
+
+            Assert.Equal(Game & " is now ready to be played", ui.Messages.Single())
+        End Using
+        CTLS.RefreshGames()
+
+        Assert.Contains("Minimum players: 2", properties)
+        Assert.Contains("Game version: 1.0.0.0", properties)
+        Assert.Equal(Game, CTLS.AvailableGames.Cast(Of CTLsHandler.CTLType)().Single().Name)
+    End Sub
+
+    ''' <summary>
+    ''' Puts the game add-in the build made into this user's games folder, as an install does.
+    ''' </summary>
+    Private Shared Sub InstallGame()
+        IO.Directory.CreateDirectory(GamesFolder())
+        IO.File.Copy(IO.Path.Combine(AppPath(), "..", "games", "Noughts.dll"), IO.Path.Combine(GamesFolder(), "Noughts.dll"), True)
+    End Sub
+
+    Private Shared Function Board(ByVal player As String) As Form
+        Return Application.OpenForms.Cast(Of Form)().SingleOrDefault(Function(f) f.Text.StartsWith(Game & " - " & player))
+    End Function
+
+    Private Shared Function GameMessages(ByVal user As String) As String()
+        Return Inbox(user).Select(Function(row) CStr(row("Subject"))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub AnInvitedUserAcceptsTheGameStartsAndMovesGoBothWaysThenItIsUninstalled()
+        Dim host As String = NewUser("host")
+        Dim guest As String = NewUser("guest")
+        InstallGame()
+        Dim main As frmMain = OpenInbox(host)
+        Try
+            Using ui As New UiScript
+                ui.Answer = DialogResult.Yes
+                main.mnuGames.PerformClick()
+                Dim games As frmGames = Application.OpenForms.OfType(Of frmGames)().Single()
+                games.lstGames.lst.SelectedIndex = games.lstGames.lst.Items.IndexOf(Game)
+                Assert.Contains("Min players: 2", games.lstProp.lst.Items.Cast(Of String)())
+                games.txtTo.Text = guest & ";"
+                Fire.Raise(games.picSend, "Click")
+                Assert.Equal("NewGameInvitation:" & host & "~" & host & "pc~" & Game & "~you", GameMessages(guest).Single())
+
+                Send(guest, host, MessageTypeEnum.Game, "invitationresult:accepted:" & guest & "pc")
+                WaitFor(Function() Board(host) IsNot Nothing)
+                Assert.Contains("StartingNewGame:" & Game & ":" & guest & "pc:" & guest & "~" & guest & "pc~2;", GameMessages(guest))
+                CType(Board(host).Controls(4), Button).PerformClick()
+                Assert.Contains("4~" & guest & "pc~" & host & "pc~" & Game, GameMessages(guest))
+                Send(guest, host, MessageTypeEnum.Game, "0~" & host & "pc~" & guest & "pc~" & Game)
+                WaitFor(Function() Board(host).Controls(0).Text = "O")
+
+                games.cmGamesDeleteGame.PerformClick()
+                Assert.Equal(New String() {"The game is running." & vbCrLf & "Would you like it to be uninstalled anyway?", Game & " has been removed"}, ui.Messages.ToArray())
+            End Using
+            Assert.Empty(CTLS.AvailableGames)
+            Assert.False(IO.File.Exists(IO.Path.Combine(GamesFolder(), "Noughts.dll")))
+            Board(host).Close()
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnInvitationIsAcceptedOrDeclinedFromItsRowAndTheAcceptedGameStartsHere()
+        Dim host As String = NewUser("host")
+        Dim guest As String = NewUser("guest")
+        InstallGame()
+        Dim main As frmMain = OpenInbox(guest)
+        Try
+            Send(host, guest, MessageTypeEnum.Game, "NewGameInvitation:" & host & "~" & host & "pc~" & Game & "~you")
+            Send(host, guest, MessageTypeEnum.Game, "NewGameInvitation:" & host & "~" & host & "pc~" & Game & "~you")
+            WaitFor(Function() main.pnlInbox.Controls.Count = 2)
+
+            Fire.Raise(Fire.Member(main.pnlInbox.Controls(0), "picOK"), "Click")
+            Fire.Raise(Fire.Member(main.pnlInbox.Controls(0), "picCancel"), "Click")
+
+            Assert.Empty(main.pnlInbox.Controls)
+            Assert.Equal(New String() {"invitationresult:accepted:" & guest & "pc", "invitationresult:declined"}, GameMessages(host))
+            Send(host, guest, MessageTypeEnum.Game, "StartingNewGame:" & Game & ":" & guest & "pc:" & guest & "~" & guest & "pc~2;")
+            WaitFor(Function() Board(guest) IsNot Nothing)
+            CType(Board(guest).Controls(8), Button).PerformClick()
+            Board(guest).Close()
+            Assert.Contains("8~" & guest & "pc~" & guest & "pc~" & Game, GameMessages(host))
+            Assert.Contains("gameclosed~" & guest & "pc~" & guest & "pc~" & Game, GameMessages(host))
+        Finally
+            main.Close()
+        End Try
+    End Sub
+End Class
