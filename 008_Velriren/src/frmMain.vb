@@ -103,12 +103,22 @@ Public Class frmMain
 
     Private Sub Fetcher_NoMessagesArrived() Handles Fetcher.NoMessagesArrived
         Polling = False
-        Me.BeginInvoke(New Action(Sub() lblStatus.Text = "Signed in as " & Config.Username & " on " & Config.DeviceDescription))
+        ShowStatus("Signed in as " & Config.Username & " on " & Config.DeviceDescription)
     End Sub
 
     Private Sub Fetcher_CanNotConnect(ByVal messages As String) Handles Fetcher.CanNotConnect
         Polling = False
-        Me.BeginInvoke(New Action(Sub() lblStatus.Text = "Unable to reach the server: " & messages))
+        ShowStatus("Unable to reach the server: " & messages)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the poll's outcome; a poll that ends after the window has closed shows nothing.
+    ''' </summary>
+    Private Sub ShowStatus(ByVal text As String)
+        Try
+            Me.BeginInvoke(New Action(Sub() lblStatus.Text = text))
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 
     ''' <summary>

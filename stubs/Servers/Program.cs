@@ -41,22 +41,25 @@ namespace Servers
             {
                 try
                 {
-                    string line = ReadLine(stream);
-                    if (line == "") return; // a connection that only checks the port
-                    string[] request = line.Split(' ');
-                    string method = request[0], path = request[1];
-                    if (path.StartsWith("http://")) path = new Uri(path).AbsolutePath;
-                    int length = -1;
-                    bool chunked = false;
-                    for (string header; (header = ReadLine(stream)) != "";)
+                    // Requests are answered one after another on the connection until the client
+                    // closes it, as the client's connection pool expects.
+                    for (string line; (line = ReadLine(stream)) != "";)
                     {
-                        string name = header.Split(':')[0].Trim().ToLowerInvariant(), value = header.Substring(header.IndexOf(':') + 1).Trim();
-                        if (name == "content-length") length = int.Parse(value);
-                        if (name == "transfer-encoding") chunked = value.ToLowerInvariant().Contains("chunked");
-                        if (name == "expect") Write(stream, "HTTP/1.1 100 Continue\r\n\r\n");
+                        string[] request = line.Split(' ');
+                        string method = request[0], path = request[1];
+                        if (path.StartsWith("http://")) path = new Uri(path).AbsolutePath;
+                        int length = -1;
+                        bool chunked = false;
+                        for (string header; (header = ReadLine(stream)) != "";)
+                        {
+                            string name = header.Split(':')[0].Trim().ToLowerInvariant(), value = header.Substring(header.IndexOf(':') + 1).Trim();
+                            if (name == "content-length") length = int.Parse(value);
+                            if (name == "transfer-encoding") chunked = value.ToLowerInvariant().Contains("chunked");
+                            if (name == "expect") Write(stream, "HTTP/1.1 100 Continue\r\n\r\n");
+                        }
+                        byte[] body = chunked ? ReadChunked(stream) : ReadBytes(stream, Math.Max(length, 0));
+                        Answer(stream, method, path, body);
                     }
-                    byte[] body = chunked ? ReadChunked(stream) : ReadBytes(stream, Math.Max(length, 0));
-                    Answer(stream, method, path, body);
                 }
                 catch (Exception e)
                 {
@@ -81,7 +84,7 @@ namespace Servers
         static void Reply(Stream stream, Soap.Response response)
         {
             Write(stream, "HTTP/1.1 " + response.Status + (response.Status == 200 ? " OK" : response.Status == 500 ? " Internal Server Error" : " Not Found") +
-                "\r\nContent-Type: " + response.ContentType + "\r\nContent-Length: " + response.Body.Length + "\r\nConnection: close\r\n\r\n");
+                "\r\nContent-Type: " + response.ContentType + "\r\nContent-Length: " + response.Body.Length + "\r\n\r\n");
             stream.Write(response.Body, 0, response.Body.Length);
         }
 
