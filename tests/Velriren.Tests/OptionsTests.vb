@@ -9,15 +9,19 @@ Public Class OptionsTests
         Config.RTL = False
         Config.AutoStartWithWindows = False
 
-        Using options As New frmConfig
-            options.Show()
-            Assert.Equal(Config.Proxy, options.txtProxy.Text)
-            Assert.Equal(Config.DeviceDescription, options.txtDesc.Text)
-            options.chkChatPopUp.Checked = False
-            options.chkRTL.Checked = True
-            options.chkAutoStart.Checked = True
-            options.btnSave.PerformClick()
+        Dim shown As String() = Nothing
+        Using ui As New UiScript, chat As New frmMainChat
+            ui.OnOpen(Of frmConfig)(Sub(options)
+                                        shown = New String() {options.txtProxy.Text, options.txtDesc.Text}
+                                        options.chkChatPopUp.Checked = False
+                                        options.chkRTL.Checked = True
+                                        options.chkAutoStart.Checked = True
+                                        options.btnSave.PerformClick()
+                                    End Sub)
+            chat.Show()
+            chat.mnuToolsOptions.PerformClick()
         End Using
+        Assert.Equal(New String() {Config.Proxy, Config.DeviceDescription}, shown)
         Config.ChatPopWhenNewMSGArrive = True
         Config.RTL = False
 
