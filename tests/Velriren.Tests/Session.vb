@@ -28,13 +28,20 @@ Module Session
     End Function
 
     ''' <summary>
+    ''' Makes the configuration file's folder, as frmMain's Load does before Config.Load.
+    ''' </summary>
+    Public Sub MakeConfigFolder()
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Config.FileLocation.Replace("\", "/")))
+    End Sub
+
+    ''' <summary>
     ''' Makes the program this user on their device, with the configuration file Config.Save writes.
     ''' Config.Save needs a Config.Load of a file first, so a file holding the user name is made when
     ''' there is none.
     ''' </summary>
     Public Sub SignIn(ByVal name As String)
         If Not IO.File.Exists(Config.FileLocation) Then
-            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Config.FileLocation.Replace("\", "/")))
+            MakeConfigFolder()
             Dim seed As New DataSet
             seed.Tables.Add("Configuration").Columns.AddRange(New DataColumn() {New DataColumn("Key"), New DataColumn("Value")})
             seed.Tables(0).Rows.Add(EncryptString128Bit("UserName"), EncryptString128Bit(name))

@@ -17,7 +17,7 @@ Public Class SetupTests
     ''' </summary>
     Private Shared Function RunWizard(ByVal ui As UiScript, ByVal page2 As Action(Of frmWiz2)) As Boolean
         Config.DeleteConfigFile()
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Config.FileLocation.Replace("\", "/")))
+        MakeConfigFolder()
         Config.Username = Nothing
         Config.Password = Nothing
         Config.DeviceDescription = Nothing
