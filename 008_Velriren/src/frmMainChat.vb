@@ -145,7 +145,6 @@ Public Class frmMainChat
 
     Private Sub setNewTxtFocus(ByVal sender As Object, ByVal e As KeyEventArgs)
         txtNewMSG.Focus()
-        txtNewMSG.Text += CInt(e.KeyData)
     End Sub
 
     Private Sub SetCOntrolsToConfigurationSettings()
@@ -552,6 +551,7 @@ Public Class frmMainChat
         mnuToolsAlwaysOnTop.Checked = False
         mnuToolsShowWhenMessageArraive.Checked = Not mnuToolsShowWhenMessageArraive.Checked
         Me.AlwaysOnTop = False
+        Me.PopOnNewMessageArrival = mnuToolsShowWhenMessageArraive.Checked
 
     End Sub
 
@@ -819,8 +819,9 @@ Public Class frmMainChat
         picSend_Click(sender, e)
     End Sub
 
-    Private Sub txtNewMSG_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtNewMSG_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNewMSG.KeyDown
         If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
             picSend_Click(sender, New EventArgs)
         End If
     End Sub

@@ -4,7 +4,7 @@ Imports Velriren.GLServer
 Public Class ChatTests
 
     <Fact>
-    Public Sub TwoUsersChatBothWaysWithTypingNoticesOptionsThatPersistAndTheArrivalSound()
+    Public Sub TwoUsersChatBothWaysWithTypingNoticesEnterToSendOptionsThatPersistAndTheArrivalSound()
         Dim user As String = NewUser("talker")
         Dim other As String = NewUser("listener")
         Dim main As frmMain = OpenInbox(user)
@@ -14,13 +14,22 @@ Public Class ChatTests
             Config.ChatEnableSound = True
 
             Using ui As New UiScript
+                ui.OnOpen(Of frmUsers)(Sub(f)
+                                           f.txtSearch.Text = other
+                                           f.btnSearch.PerformClick()
+                                           f.lstSearch.SelectedIndex = 0
+                                           f.btnOK.PerformClick()
+                                       End Sub)
                 main.mnuChat.PerformClick()
                 Dim chat As frmMainChat = Application.OpenForms.OfType(Of frmMainChat)().Single()
-                chat.txtTo.Text = other & ";"
+                Fire.Raise(chat.picContacts, "Click")
+                Fire.Press(chat.txtMSGLog.txt, Keys.H, "h"c)
+                Dim focusMoved As Boolean = chat.txtNewMSG.txt.Focused
                 chat.txtNewMSG.Text = "Hi there"
                 Fire.Raise(chat.txtNewMSG.txt, "KeyUp", New KeyEventArgs(Keys.I))
                 WaitFor(Function() Inbox(other).Any(Function(row) CStr(row("Subject")) = "!!@@##@@!!@@##"))
-                Fire.Raise(chat.picSend, "Click")
+                Fire.Press(chat.txtNewMSG.txt, Keys.Enter, ChrW(13))
+                Dim leftInBox As String = chat.txtNewMSG.Text
 
                 Send(other, user, MessageTypeEnum.Chat, "Hello back")
                 Send(other, user, MessageTypeEnum.Chat, "!!@@##@@!!@@##")
@@ -34,6 +43,14 @@ Public Class ChatTests
                 Assert.True(Config.Load())
                 Assert.False(Config.ChatEnableSound)
                 Assert.True(Config.ChatAlwaysOnTop)
+                chat.mnuToolsShowWhenMessageArraive.PerformClick()
+                Config.ChatPopWhenNewMSGArrive = False
+                Assert.True(Config.Load())
+                Assert.True(chat.mnuToolsShowWhenMessageArraive.Checked)
+                Assert.True(Config.ChatPopWhenNewMSGArrive)
+                Assert.False(Config.ChatAlwaysOnTop)
+                Assert.True(focusMoved)
+                Assert.Equal("", leftInBox)
                 Assert.Equal(other & " is typing...", typing)
                 Assert.Contains(" " & other.ToUpper() & ") Hello back", chat.txtMSGLog.Text)
                 Assert.Contains(" me) Hi there", chat.txtMSGLog.Text)
