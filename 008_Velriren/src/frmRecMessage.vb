@@ -213,7 +213,7 @@ Public Class frmRecMessage
         SaveFileDialog1.FileName = lvFiles.lst.SelectedItems(0).SubItems(0).Text
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                System.IO.File.Copy(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Velriren\" & lvFiles.lst.SelectedItems(0).SubItems(1).Text, SaveFileDialog1.FileName)
+                System.IO.File.Copy(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Velriren\" & lvFiles.lst.SelectedItems(0).SubItems(1).Text, SaveFileDialog1.FileName, True)
             Catch ex As Exception
 
             End Try

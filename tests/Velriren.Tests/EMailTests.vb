@@ -48,7 +48,7 @@ Public Class EMailTests
     End Sub
 
     <Fact>
-    Public Sub TheRecipientReadsSavesAnAttachmentRepliesAndForwards()
+    Public Sub TheRecipientReadsSavesAnAttachmentOverAnOlderFileRepliesAndForwards()
         Dim writer As String = NewUser("writer")
         Dim reader As String = NewUser("reader")
         Dim third As String = NewUser("third")
@@ -59,6 +59,7 @@ Public Class EMailTests
         Try
             WaitFor(Function() main.pnlInbox.Controls.Count = 1)
             Dim saveAs As String = IO.Path.Combine(IO.Path.GetTempPath(), FreshName("saved") & ".txt")
+            IO.File.WriteAllText(saveAs, "an older file")
 
             Using ui As New UiScript
                 Fire.Raise(main.pnlInbox.Controls(0), "DoubleClick")

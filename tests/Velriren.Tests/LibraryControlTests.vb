@@ -36,14 +36,13 @@ Public Class RowControlTests
     End Sub
 
     <Fact>
-    Public Sub SelectingAnEMailRowSwapsItsBackgroundImage()
+    Public Sub SelectingAnEMailRowShowsAnotherBackground()
         Using row As New ctlMail.ctlEMail
             row.IsSelected = True
-            Dim selected As Image = row.BackgroundImage
+            Dim selected As Color = CType(row.BackgroundImage, Bitmap).GetPixel(8, 8)
             row.IsSelected = False
 
-            Assert.NotNull(selected)
-            Assert.NotSame(selected, row.BackgroundImage)
+            Assert.NotEqual(selected, CType(row.BackgroundImage, Bitmap).GetPixel(8, 8))
         End Using
     End Sub
 
