@@ -5,7 +5,7 @@
 Public Class frmGames
     ''' <summary>
     ''' Handlers bound with Handles follow whatever instance this field holds. The AddHandler calls
-    ''' in StartInvitationGame attach to one instance only.
+    ''' in StartInvitationGame and StartGame attach to one instance only.
     ''' </summary>
     Private WithEvents ActiveGame As GameDSK.GameBO
     Private WithEvents PendingForm As frmGamePending
@@ -63,6 +63,7 @@ Public Class frmGames
         With New frmInstallGames
             Me.Hide()
             .ShowDialog()
+            .Dispose()
             Me.Show()
             RefreshGamesList()
         End With
@@ -195,6 +196,8 @@ Public Class frmGames
         ActiveGame = CTLS.GetGame(lstGames.lst.Items(lstGames.lst.SelectedIndex))
         ActiveGame.LocalPlayer.Name = Config.Username
         ActiveGame.LocalPlayer.UsedDevice = Config.DeviceDescription
+        AddHandler ActiveGame.TerminateGame, AddressOf GameFormClosed
+        AddHandler ActiveGame.AcceptGameRequest, AddressOf GameFormOpened
         Dim sPlayers As String = ""
         Dim i As Integer = 2
         For Each p As frmGamePending.PlayerState In PendingForm.players
@@ -437,6 +440,7 @@ Public Class frmGames
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 txtTo.Text &= .SelectedUser
             End If
+            .Dispose()
         End With
     End Sub
     Private Sub picOKNormal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSendNormal.Click

@@ -529,6 +529,7 @@ Public Class frmMainChat
         Dim frmcfg As New frmConfig
 
         frmcfg.ShowDialog()
+        frmcfg.Dispose()
         SetCOntrolsToConfigurationSettings()
 
     End Sub
@@ -797,6 +798,7 @@ Public Class frmMainChat
             Next
 
         End If
+        frmusers.Dispose()
 
         picContacts.Image = picContactsNormal.Image
         tmrUsers_Tick(Me, New System.EventArgs)

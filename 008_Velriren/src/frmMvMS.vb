@@ -24,6 +24,7 @@ Public Class frmMvMS
         Else
             Me.Close()
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

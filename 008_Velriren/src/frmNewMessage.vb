@@ -122,6 +122,7 @@ Public Class frmNewMessage
         If usr.ShowDialog() = DialogResult.OK Then
             txtTo.Text = txtTo.Text.Trim() & usr.SelectedUser.Trim()
         End If
+        usr.Dispose()
     End Sub
 
     Private Sub picAttach_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAttach.Click

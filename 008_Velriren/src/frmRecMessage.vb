@@ -143,6 +143,7 @@ Public Class frmRecMessage
         frmResponse.txtBody.Text = ControlChars.CrLf & ControlChars.CrLf & "--------------------------------" & ControlChars.CrLf & "From: " & txtFrom.Text & ControlChars.CrLf & "Subject: " & _
           txtSubject.Text & ControlChars.CrLf & "Sent on: " & lblSentOn.Text & ControlChars.CrLf & txtBody.Text
         frmResponse.ShowDialog()
+        frmResponse.Dispose()
 
         Me.Close()
         picFwd.Image = picFwdNormal.Image
@@ -156,6 +157,7 @@ Public Class frmRecMessage
         txtSubject.Text & ControlChars.CrLf & "Sent on: " & lblSentOn.Text & ControlChars.CrLf & txtBody.Text
 
         frmResponse.ShowDialog()
+        frmResponse.Dispose()
 
         Me.Close()
         picReply.Image = picReplyNormal.Image

@@ -123,6 +123,7 @@ Public Class frmWiz2
                                 nextForm.IsNewUser = chkNewUser.Checked
 
                                 Dim nf As DialogResult = nextForm.ShowDialog()
+                                nextForm.Dispose()
                                 ' No from frmWiz3 means its Back button was used, and this form
                                 ' stays open for editing. Any other result is copied here, which
                                 ' closes this modal form with the same result.
@@ -153,6 +154,7 @@ Public Class frmWiz2
                                     nextForm = New frmWiz3
                                     nextForm.IsNewUser = chkNewUser.Checked
                                     Dim nf As DialogResult = nextForm.ShowDialog()
+                                    nextForm.Dispose()
                                     If nf <> Windows.Forms.DialogResult.No Then
 
                                         Me.DialogResult = nf
@@ -208,6 +210,7 @@ Public Class frmWiz2
                             nextForm.IsNewUser = chkNewUser.Checked
 
                             Dim nf As DialogResult = nextForm.ShowDialog()
+                            nextForm.Dispose()
                             If nf <> Windows.Forms.DialogResult.No Then
 
                                 Me.DialogResult = nf

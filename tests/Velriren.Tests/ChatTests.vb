@@ -14,12 +14,7 @@ Public Class ChatTests
             Config.ChatEnableSound = True
 
             Using ui As New UiScript
-                ui.OnOpen(Of frmUsers)(Sub(f)
-                                           f.txtSearch.Text = other
-                                           f.btnSearch.PerformClick()
-                                           f.lstSearch.SelectedIndex = 0
-                                           f.btnOK.PerformClick()
-                                       End Sub)
+                ui.PickContact(other)
                 main.mnuChat.PerformClick()
                 Dim chat As frmMainChat = Application.OpenForms.OfType(Of frmMainChat)().Single()
                 Fire.Raise(chat.picContacts, "Click")

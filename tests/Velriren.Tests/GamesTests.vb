@@ -10,28 +10,38 @@ Public Class GamesTests
     End Function
 
     <Fact>
-    Public Sub InstallingAGameShowsItsPropertiesAndDownloadsItFromTheGamesServer()
-        SignIn(NewUser("installer"))
+    Public Sub WithNoGamesTheGamesWindowOffersTheDownloadWhichShowsItsPropertiesAndInstallsAGameThatCanBeUninstalled()
+        Dim user As String = NewUser("installer")
         IO.Directory.CreateDirectory(GamesFolder())
         IO.File.Delete(IO.Path.Combine(GamesFolder(), "Noughts.dll"))
+        ConfirmToDownloadGames = False
+        Dim main As frmMain = OpenInbox(user)
         Dim properties As New List(Of String)
-        Using ui As New UiScript
-            ui.OnOpen(Of frmInstallGames)(Sub(f)
-                                              f.lstGames.lst.SelectedIndex = f.lstGames.lst.Items.IndexOf(Game)
-                                              properties.AddRange(f.lstProp.lst.Items.Cast(Of String)())
-                                              Fire.Raise(f.picInstall, "Click")
-                                          End Sub)
-            Using install As New frmInstallGames
-                install.ShowDialog()
+        Dim installed As String() = Nothing
+        Try
+            Using ui As New UiScript
+                ui.Answer = DialogResult.Yes
+                ui.OnOpen(Of frmInstallGames)(Sub(f)
+                                                  f.lstGames.lst.SelectedIndex = f.lstGames.lst.Items.IndexOf(Game)
+                                                  properties.AddRange(f.lstProp.lst.Items.Cast(Of String)())
+                                                  Fire.Raise(f.picInstall, "Click")
+                                              End Sub)
+                main.mnuGames.PerformClick()
+                Dim games As frmGames = Application.OpenForms.OfType(Of frmGames)().Single()
+                installed = games.lstGames.lst.Items.Cast(Of String)().ToArray()
+                games.lstGames.lst.SelectedIndex = 0
+                Fire.Raise(games.picUninstall, "Click")
+
+                Assert.Equal(New String() {"There are no games installed. Would you like to download new games now?", Game & " is now ready to be played", "Delete " & Game & "?", Game & " has been removed"}, ui.Messages.ToArray())
             End Using
-
-            Assert.Equal(Game & " is now ready to be played", ui.Messages.Single())
-        End Using
-        CTLS.RefreshGames()
-
+        Finally
+            main.Close()
+        End Try
         Assert.Contains("Minimum players: 2", properties)
         Assert.Contains("Game version: 1.0.0.0", properties)
-        Assert.Equal(Game, CTLS.AvailableGames.Cast(Of CTLsHandler.CTLType)().Single().Name)
+        Assert.Equal(New String() {Game}, installed)
+        Assert.Empty(CTLS.AvailableGames)
+        Assert.False(IO.File.Exists(IO.Path.Combine(GamesFolder(), "Noughts.dll")))
     End Sub
 
     ''' <summary>
@@ -51,7 +61,7 @@ Public Class GamesTests
     End Function
 
     <Fact>
-    Public Sub AnInvitedUserAcceptsTheGameStartsAndMovesGoBothWaysThenItIsUninstalled()
+    Public Sub AnInvitedUserAcceptsTheGameStartsMovesGoBothWaysClosingTheBoardIsToldThenItIsUninstalled()
         Dim host As String = NewUser("host")
         Dim guest As String = NewUser("guest")
         InstallGame()
@@ -59,11 +69,12 @@ Public Class GamesTests
         Try
             Using ui As New UiScript
                 ui.Answer = DialogResult.Yes
+                ui.PickContact(guest)
                 main.mnuGames.PerformClick()
                 Dim games As frmGames = Application.OpenForms.OfType(Of frmGames)().Single()
                 games.lstGames.lst.SelectedIndex = games.lstGames.lst.Items.IndexOf(Game)
                 Assert.Contains("Min players: 2", games.lstProp.lst.Items.Cast(Of String)())
-                games.txtTo.Text = guest & ";"
+                Fire.Raise(games.picContacts, "Click")
                 Fire.Raise(games.picSend, "Click")
                 Assert.Equal("NewGameInvitation:" & host & "~" & host & "pc~" & Game & "~you", GameMessages(guest).Single())
 
@@ -74,13 +85,14 @@ Public Class GamesTests
                 Assert.Contains("4~" & guest & "pc~" & host & "pc~" & Game, GameMessages(guest))
                 Send(guest, host, MessageTypeEnum.Game, "0~" & host & "pc~" & guest & "pc~" & Game)
                 WaitFor(Function() Board(host).Controls(0).Text = "O")
+                Board(host).Close()
+                Assert.Contains("gameclosed~" & guest & "pc~" & host & "pc~" & Game, GameMessages(guest))
 
                 games.cmGamesDeleteGame.PerformClick()
                 Assert.Equal(New String() {"The game is running." & vbCrLf & "Would you like it to be uninstalled anyway?", Game & " has been removed"}, ui.Messages.ToArray())
             End Using
             Assert.Empty(CTLS.AvailableGames)
             Assert.False(IO.File.Exists(IO.Path.Combine(GamesFolder(), "Noughts.dll")))
-            Board(host).Close()
         Finally
             main.Close()
         End Try

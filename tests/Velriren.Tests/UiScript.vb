@@ -24,6 +24,18 @@ Public Class UiScript
     End Sub
 
     ''' <summary>
+    ''' Picks this user in the contacts window (frmUsers) when it opens: searched by name, then OK.
+    ''' </summary>
+    Public Sub PickContact(ByVal name As String)
+        OnOpen(Of frmUsers)(Sub(f)
+                                f.txtSearch.Text = name
+                                f.btnSearch.PerformClick()
+                                f.lstSearch.SelectedIndex = 0
+                                f.btnOK.PerformClick()
+                            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The same for a window of the framework's own, known only by its type's name, such as Mono's
     ''' file dialog window, "DialogForm".
     ''' </summary>
@@ -61,11 +73,13 @@ Public Class UiScript
 
     ''' <summary>
     ''' Ends the script, then lets the finalizers of the windows it drove run while this thread
-    ''' still pumps messages: under Mono a dialog the program left undisposed fails there, in the
-    ''' test that used it, rather than at some later collection.
+    ''' still pumps messages, and fails where a window of the program's that it drove was closed and
+    ''' left undisposed: under Mono such a dialog can end the program when it is finalized, so it
+    ''' fails here, in the test that used it, rather than at some later collection.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Dispose()
+        Dim undisposed As String() = Seen.Where(Function(f) f.GetType().Assembly Is GetType(frmMain).Assembly AndAlso Not f.Visible AndAlso Not f.IsDisposed).Select(Function(f) f.GetType().Name).ToArray()
         GC.Collect()
         Dim done As Boolean = False
         Dim waiter As New Threading.Thread(Sub()
@@ -74,5 +88,6 @@ Public Class UiScript
                                            End Sub)
         waiter.Start()
         WaitFor(Function() done)
+        Assert.Empty(undisposed)
     End Sub
 End Class
