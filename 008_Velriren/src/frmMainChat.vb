@@ -111,6 +111,10 @@ Public Class frmMainChat
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        ' Starts the ad panel's browser now, as Mono's starts it only on first use: once another
+        ' window's browser is disposed, a browser that has not started never does, and a dialog that
+        ' disables this window then fails in its Refresh and ends the program.
+        Dim started As Boolean = AdsPanel.CanGoBack
     End Sub
 
 #End Region

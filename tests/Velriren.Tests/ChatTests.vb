@@ -4,7 +4,7 @@ Imports Velriren.GLServer
 Public Class ChatTests
 
     <Fact>
-    Public Sub TwoUsersChatBothWaysWithTypingNoticesEnterToSendOptionsThatPersistAndTheArrivalSound()
+    Public Sub AfterReadingAnEMailTwoUsersChatBothWaysWithTypingNoticesEnterToSendOptionsThatPersistAndTheArrivalSound()
         Dim user As String = NewUser("talker")
         Dim other As String = NewUser("listener")
         Dim main As frmMain = OpenInbox(user)
@@ -15,6 +15,10 @@ Public Class ChatTests
 
             Using ui As New UiScript
                 ui.PickContact(other)
+                Send(other, user, MessageTypeEnum.Email, "Read before the chat")
+                WaitFor(Function() main.pnlInbox.Controls.Count = 1)
+                Fire.Raise(main.pnlInbox.Controls(0), "DoubleClick")
+                Application.OpenForms.OfType(Of frmRecMessage)().Single().Close()
                 main.mnuChat.PerformClick()
                 Dim chat As frmMainChat = Application.OpenForms.OfType(Of frmMainChat)().Single()
                 Fire.Raise(chat.picContacts, "Click")
