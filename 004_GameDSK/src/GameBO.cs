@@ -222,7 +222,8 @@ namespace GameDSK
         public virtual int NumberOfPlayers
         {
 
-            get { return Players.Count - 1; }
+            // Players holds the other players only, so the local player is added.
+            get { return Players.Count + 1; }
 
         }
 

@@ -51,6 +51,15 @@ namespace Libraries.Tests
             Assert.Equal("move 2|bob|alice", specific);
             Assert.True(terminated);
         }
+
+        [Fact]
+        public void CountsTheLocalPlayerWithTheOthers()
+        {
+            var game = new TestGame();
+            game.Players.Add(new GameBO.Player { Name = "bob" });
+
+            Assert.Equal(2, game.NumberOfPlayers);
+        }
     }
 
     public class BOCTLTests
