@@ -85,7 +85,6 @@ Public Class ctlSvMS
         AddHandler Label3.DoubleClick, AddressOf Me.ctlEMail_DblClick
         AddHandler lblSender.DoubleClick, AddressOf Me.ctlEMail_DblClick
         AddHandler lblSentOn.DoubleClick, AddressOf Me.ctlEMail_DblClick
-        AddHandler btnDelete.Click, AddressOf Me.ctlEMail_btnDeletedClick
 
 
     End Sub
