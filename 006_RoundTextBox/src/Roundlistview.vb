@@ -54,7 +54,14 @@ Public Class RoundListView
         RaiseEvent MouseLeave(sender, e)
     End Sub
     Public Sub txtMouseEnterHandler(ByVal sender As Object, ByVal e As System.EventArgs)
-        RaiseEvent MouseEnter(sender, e)
+        ' MouseEnter supplies plain EventArgs, so a MouseEventArgs is built with no button and the
+        ' cursor in lst client coordinates, as RoundComboBox does.
+        Dim mouseArgs As System.Windows.Forms.MouseEventArgs = TryCast(e, System.Windows.Forms.MouseEventArgs)
+        If mouseArgs Is Nothing Then
+            Dim pos As System.Drawing.Point = lst.PointToClient(Control.MousePosition)
+            mouseArgs = New System.Windows.Forms.MouseEventArgs(MouseButtons.None, 0, pos.X, pos.Y, 0)
+        End If
+        RaiseEvent MouseEnter(sender, mouseArgs)
     End Sub
     ''' <summary>
     ''' The sender passed on is the inner ListView, not this control.
