@@ -73,8 +73,7 @@ Public Class RowControlTests
             Fire.Raise(Fire.Member(row, "btnDelete"), "Click")
 
             Assert.Equal("file.wav", row.AdditionalData)
-            Assert.Equal(New String() {"Click 42", "DoubleClick 42"}, events.Names.Take(2).ToArray())
-            Assert.Contains("Deleted 42", events.Names)
+            Assert.Equal(New String() {"Click 42", "DoubleClick 42", "Deleted 42"}, events.Names.ToArray())
         End Using
     End Sub
 End Class
@@ -111,6 +110,19 @@ Public Class RoundTextBoxTests
             list.lst.SelectedIndex = 1
 
             Assert.Same(list.lst, changed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListViewPassesTheMouseEnteringItsInnerListAsMouseEventArgs()
+        Using view As New RoundTextBox.RoundListView
+            Dim entered As MouseEventArgs = Nothing
+            AddHandler view.MouseEnter, Sub(sender, e) entered = e
+            AddHandler view.lst.MouseEnter, AddressOf view.txtMouseEnterHandler
+
+            Fire.Raise(view.lst, "MouseEnter")
+
+            Assert.Equal(MouseButtons.None, entered.Button)
         End Using
     End Sub
 End Class
