@@ -26,7 +26,8 @@ namespace RuntimeResMan
                 // The extension test is case-insensitive, so ".WAV" resources are loaded too.
                 if (Path.GetExtension(sounds[i]).ToLower() == ".wav")
                 {
-                    _sounds.Add(new Sound(sounds[i], target.GetManifestResourceStream(sounds[i])));
+                    using (Stream stream = target.GetManifestResourceStream(sounds[i]))
+                        _sounds.Add(new Sound(sounds[i], stream));
                 }
             }
         }
@@ -66,9 +67,11 @@ namespace RuntimeResMan
         private const uint SND_ASYNC = 0x0001;
         private const uint SND_MEMORY = 0x0004;
         [DllImport("Winmm.dll")]
-        private static extern bool PlaySound(byte[] data, IntPtr hMod, uint dwFlags);
+        private static extern bool PlaySound(IntPtr data, IntPtr hMod, uint dwFlags);
         private string _name = string.Empty;
         private byte[] _data;
+        // winmm reads the data while an asynchronous sound plays, so it stays pinned until Dispose.
+        private GCHandle _pinned;
         internal Sound(string name, Stream stream)
         {
             int mSize = (int)stream.Length;
@@ -99,12 +102,20 @@ namespace RuntimeResMan
         {
             // SND_MEMORY makes winmm treat the array as the whole wave image, and SND_ASYNC
             // returns before playback ends.
-            PlaySound(_data, IntPtr.Zero, SND_MEMORY | SND_ASYNC);
+            if (!_pinned.IsAllocated)
+                _pinned = GCHandle.Alloc(_data, GCHandleType.Pinned);
+            PlaySound(_pinned.AddrOfPinnedObject(), IntPtr.Zero, SND_MEMORY | SND_ASYNC);
         }
 
 
         public void Dispose()
         {
+            if (_pinned.IsAllocated)
+            {
+                // Stops a sound still playing from the data before it is released.
+                PlaySound(IntPtr.Zero, IntPtr.Zero, 0);
+                _pinned.Free();
+            }
             GC.SuppressFinalize(this);
         }
     }
