@@ -36,8 +36,8 @@ Public Class ctlEMail
         Catch ex As Exception
         End Try
         Try
-            ' Rows with more than seven columns read column 8, the rest column 6.
-            If DR.ItemArray.Length > 7 Then
+            ' Rows with more than eight columns read column 8, the rest column 6.
+            If DR.ItemArray.Length > 8 Then
                 Advertisment = DR.Item(8)
             Else
                 Advertisment = DR.Item(6)
@@ -47,12 +47,12 @@ Public Class ctlEMail
         End Try
 
 
-        ' These reads are unguarded, so a missing column or a DBNull value here throws out of
-        ' CreateHeader.
-        lblSender.Text = DR.Item(1)
-        lblSentOn.Text = DR.Item(2)
-        lblSubject.Text = DR.Item(0)
-        _importance = DR.Item(5)
+        ' These reads are unguarded, so a missing column here throws out of CreateHeader; a DBNull
+        ' value shows as an empty label.
+        lblSender.Text = DR.Item(1) & ""
+        lblSentOn.Text = DR.Item(2) & ""
+        lblSubject.Text = DR.Item(0) & ""
+        If Not IsDBNull(DR.Item(5)) Then _importance = DR.Item(5)
         ' Each call adds the label handlers again, so a second call on one instance makes a label
         ' click raise the event twice.
         AddEventHanlers()
