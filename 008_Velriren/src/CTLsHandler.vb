@@ -74,6 +74,7 @@ Public Class CTLsHandler
         For Each g In _games
             g = Nothing
         Next
+        _games.Clear()
         GC.Collect()
     End Sub
 
@@ -110,8 +111,9 @@ Public Class CTLsHandler
         Dim len As Integer = file.Length
         Dim Bytes(file.Length) As Byte
         Dim n As Int32 = fstrm.Read(Bytes, 0, len)
-        asm = Assembly.Load(Bytes)
+        ' Closed before the load, which throws for a file that is no assembly.
         fstrm.Close()
+        asm = Assembly.Load(Bytes)
     End Sub
 
     Private Function TryLoadingGame(ByVal path As String) As Boolean

@@ -171,7 +171,7 @@ Public Class frmGames
         ' every other entry becomes a remote player, and the invitor was already added first.
         For Each s As String In Players.Split(";"c)
             If Not s Is Nothing And s.Trim <> "" Then
-                If s.Split("~"c)(0).ToLower.Trim <> Config.Username Then
+                If s.Split("~"c)(0).ToLower.Trim <> Config.Username.ToLower.Trim Then
                     Dim pl As New GameDSK.GameBO.Player
                     With pl
                         .Name = s.Split("~"c)(0)
@@ -225,11 +225,11 @@ Public Class frmGames
         aParmsOut(0) = ""
         For Each p As frmGamePending.PlayerState In PendingForm.players
             If p.State = frmGamePending.PlayerState.StateEnum.Accepted Then
-                ' Field 2 carries the recipient's own device. Delivery is tried to that device
-                ' first, then to the user without a device; a double failure is only reported and
-                ' the loop continues.
-                If SendMessageToDevice(GLServer.MessageTypeEnum.Game, p.Name, p.UsedDevice, "StartingNewGame:" & ActiveGame.Name & ":" & p.UsedDevice & ":" & sPlayers, aHeadersOut, aParmsOut, Message) <= 0 Then
-                    If SendMessage(GLServer.MessageTypeEnum.Game, p.Name, "StartingNewGame:" & ActiveGame.Name & ":" & p.UsedDevice & ":" & sPlayers, aHeadersOut, aParmsOut, Message) <= 0 Then
+                ' Field 2 carries the invitor's device, which the invitee sends its game traffic
+                ' to. Delivery is tried to the recipient's device first, then to the user without a
+                ' device; a double failure is only reported and the loop continues.
+                If SendMessageToDevice(GLServer.MessageTypeEnum.Game, p.Name, p.UsedDevice, "StartingNewGame:" & ActiveGame.Name & ":" & Config.DeviceDescription & ":" & sPlayers, aHeadersOut, aParmsOut, Message) <= 0 Then
+                    If SendMessage(GLServer.MessageTypeEnum.Game, p.Name, "StartingNewGame:" & ActiveGame.Name & ":" & Config.DeviceDescription & ":" & sPlayers, aHeadersOut, aParmsOut, Message) <= 0 Then
                         MsgBox("unable to start the game on " & p.Name & "'s " & p.UsedDevice, MsgBoxStyle.Information)
                     End If
                 End If
@@ -448,6 +448,7 @@ Public Class frmGames
     Private Sub picSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picSend.Click
         Dim oPollThread As New System.Threading.Thread(AddressOf UpdatePrioriry)
         oPollThread.Start()
+        If lstGames.lst.SelectedItem Is Nothing Then Exit Sub
         Dim g As GameDSK.GameBO = CTLS.GetGame(lstGames.lst.Items(lstGames.lst.SelectedIndex))
         ' Counts exclude the local user. With min 2 and max 4, one to three names pass both
         ' checks.
@@ -523,8 +524,8 @@ Public Class frmGames
             Exit Sub
         End Try
 
-        ' When a different game is active, neither branch runs and nothing is deleted.
-        If Not ActiveGame Is Nothing Then
+        ' Only the game that is running asks first; any other game is deleted as when none runs.
+        If Not ActiveGame Is Nothing AndAlso ActiveGame.Name = lstGames.lst.Items(lstGames.lst.SelectedIndex) Then
             If ActiveGame.Name = lstGames.lst.Items(lstGames.lst.SelectedIndex) Then
                 If MsgBox("The game is running." & vbCrLf & "Would you like it to be uninstalled anyway?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
                     Exit Sub

@@ -5,6 +5,23 @@ Public Class GamesTests
 
     Private Const Game As String = "Noughts and Crosses"
 
+    ''' <summary>
+    ''' A game other than the installed one, as the last game played here.
+    ''' </summary>
+    Private Class OtherGame
+        Inherits GameDSK.GameBO
+        Public Overrides ReadOnly Property MaxNumberOfPlayes As Integer = 2
+        Public Overrides ReadOnly Property MinNumberOfPlayes As Integer = 2
+        Public Overrides ReadOnly Property Name As String = "Chess"
+        Public Overrides ReadOnly Property GameDescription As String = ""
+        Public Overrides ReadOnly Property SupportsTeams As Boolean = False
+    End Class
+
+    ''' <summary>
+    ''' The games window's running game.
+    ''' </summary>
+    Private Shared ReadOnly ActiveGame As Reflection.PropertyInfo = GetType(frmGames).GetProperty("ActiveGame", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+
     Private Shared Function GamesFolder() As String
         Return IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Velriren", "games")
     End Function
@@ -29,6 +46,8 @@ Public Class GamesTests
                 main.mnuGames.PerformClick()
                 Dim games As frmGames = Application.OpenForms.OfType(Of frmGames)().Single()
                 installed = games.lstGames.lst.Items.Cast(Of String)().ToArray()
+                Fire.Raise(games.picSend, "Click")
+                ActiveGame.SetValue(games, New OtherGame)
                 games.lstGames.lst.SelectedIndex = 0
                 Fire.Raise(games.picUninstall, "Click")
 
@@ -80,7 +99,7 @@ Public Class GamesTests
 
                 Send(guest, host, MessageTypeEnum.Game, "invitationresult:accepted:" & guest & "pc")
                 WaitFor(Function() Board(host) IsNot Nothing)
-                Assert.Contains("StartingNewGame:" & Game & ":" & guest & "pc:" & guest & "~" & guest & "pc~2;", GameMessages(guest))
+                Assert.Contains("StartingNewGame:" & Game & ":" & host & "pc:" & guest & "~" & guest & "pc~2;", GameMessages(guest))
                 CType(Board(host).Controls(4), Button).PerformClick()
                 Assert.Contains("4~" & guest & "pc~" & host & "pc~" & Game, GameMessages(guest))
                 Send(guest, host, MessageTypeEnum.Game, "0~" & host & "pc~" & guest & "pc~" & Game)
@@ -101,7 +120,7 @@ Public Class GamesTests
     <Fact>
     Public Sub AnInvitationIsAcceptedOrDeclinedFromItsRowAndTheAcceptedGameStartsHere()
         Dim host As String = NewUser("host")
-        Dim guest As String = NewUser("guest")
+        Dim guest As String = NewUser("Guest")
         InstallGame()
         Dim main As frmMain = OpenInbox(guest)
         Try
@@ -114,12 +133,16 @@ Public Class GamesTests
 
             Assert.Empty(main.pnlInbox.Controls)
             Assert.Equal(New String() {"invitationresult:accepted:" & guest & "pc", "invitationresult:declined"}, GameMessages(host))
-            Send(host, guest, MessageTypeEnum.Game, "StartingNewGame:" & Game & ":" & guest & "pc:" & guest & "~" & guest & "pc~2;")
+            Send(host, guest, MessageTypeEnum.Game, "StartingNewGame:" & Game & ":" & host & "pc:" & guest & "~" & guest & "pc~2;")
             WaitFor(Function() Board(guest) IsNot Nothing)
+            Dim started As GameDSK.GameBO = ActiveGame.GetValue(Fire.Member(main, "Games"))
+            Assert.Equal(New String() {host}, started.Players.Cast(Of GameDSK.GameBO.Player)().Select(Function(p) p.Name).ToArray())
             CType(Board(guest).Controls(8), Button).PerformClick()
             Board(guest).Close()
-            Assert.Contains("8~" & guest & "pc~" & guest & "pc~" & Game, GameMessages(host))
-            Assert.Contains("gameclosed~" & guest & "pc~" & guest & "pc~" & Game, GameMessages(host))
+            Assert.Contains("8~" & host & "pc~" & guest & "pc~" & Game, GameMessages(host))
+            Assert.Contains("gameclosed~" & host & "pc~" & guest & "pc~" & Game, GameMessages(host))
+            CTLS.ClearAll()
+            Assert.Empty(CTLS.AvailableGames)
         Finally
             main.Close()
         End Try
