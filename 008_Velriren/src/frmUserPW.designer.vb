@@ -47,6 +47,7 @@ Partial Class frmUserPW
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.cntxtExit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tmrRetry = New System.Windows.Forms.Timer(Me.components)
         CType(Me.picCancelNormal, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picCancelHover, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picCancelDown, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -238,6 +239,10 @@ Partial Class frmUserPW
         Me.cntxtExit.Size = New System.Drawing.Size(152, 22)
         Me.cntxtExit.Text = "E&xit"
         '
+        'tmrRetry
+        '
+        Me.tmrRetry.Interval = 6000
+        '
         'frmUserPW
         '
         Me.AcceptButton = Me.btnOK
@@ -294,5 +299,6 @@ Partial Class frmUserPW
     Public WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents cntxtExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tmrRetry As System.Windows.Forms.Timer
     Friend WithEvents picOK As System.Windows.Forms.PictureBox
 End Class

@@ -26,6 +26,7 @@ Public Class frmUserPW
                     If _userClosed Then
                         Me.DialogResult = Windows.Forms.DialogResult.Cancel
                         Me.Close()
+                        Exit Sub
                     End If
                     Dim gl As New GLServer.Messages
                     Dim myProxy As Net.WebProxy
@@ -63,15 +64,12 @@ Public Class frmUserPW
                         If _userClosed Then
                             Me.DialogResult = Windows.Forms.DialogResult.Cancel
                             Me.Close()
+                            Exit Sub
                         End If
                         Me.Cursor = Cursors.Arrow
 
-                        'This sleep cannot be interupted - therfore you can't close the app
-                        'while you are waiting here - just close the form....
-                        Thread.Sleep(6000)
-
-                        'try again recursively
-                        btnOK_Click(sender, e)
+                        'try again in six seconds; meanwhile the tray menu's Exit ends the sign-in
+                        tmrRetry.Start()
                     End Try
                 End If
             End If
@@ -148,7 +146,22 @@ Public Class frmUserPW
         '--------------------------------------------------------------
         '   User asked to exit the app
         _userClosed = True
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
         '--------------------------------------------------------------
+    End Sub
+
+    ''' <summary>
+    ''' Takes the icon out of the tray while the window system is still there; a cancelled sign-in
+    ''' ends the program before this form is disposed, and under Mono a tray icon left to the
+    ''' finalizer then fails the exit.
+    ''' </summary>
+    Private Sub frmUserPW_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        NotifyIcon1.Visible = False
+    End Sub
+
+    Private Sub tmrRetry_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRetry.Tick
+        tmrRetry.Stop()
+        btnOK_Click(sender, e)
     End Sub
 #End Region
 

@@ -115,6 +115,9 @@ Public Class frmWiz3
     End Sub
 
     Private Sub btnFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFinish.Click
+        ' The designer's OK result of btnFinish would close the wizard on every return below; it is
+        ' set again at the end, once the configuration is saved.
+        Me.DialogResult = System.Windows.Forms.DialogResult.None
         ' The name goes through formatText before the empty check, so the check and the
         ' registration use the same text.
         txtDeviceName.Text = formatText(txtDeviceName.Text)
@@ -131,8 +134,8 @@ Public Class frmWiz3
             Dim errMsg As String = ""
             Dim devType As Short
             ' These strings must match the items added in Load exactly. Desktop 3, Laptop 4, Smart
-            ' Phone 1 and PDA 2 are the codes sent to the server.
-            Select Case cmbDeviceType.cmb.SelectedItem.ToString
+            ' Phone 1 and PDA 2 are the codes sent to the server; with no type chosen it stays 0.
+            Select Case CStr(cmbDeviceType.cmb.SelectedItem)
                 Case "Desktop"
                     devType = 3
                 Case "Laptop"
@@ -152,11 +155,12 @@ Public Class frmWiz3
                 End If
             Catch ex As Exception
                 MsgBox("Unable to get the devices list", MsgBoxStyle.Critical)
+                Exit Sub
             End Try
         Else
-            ' CStr of Nothing gives "", so having no selection counts as empty.
-            If CStr(cmbDeviceName.cmb.SelectedItem) <> "" Then
-                Config.DeviceDescription = CStr(cmbDeviceName.cmb.SelectedItem)
+            ' The list's text is the picked item or the name typed into it.
+            If cmbDeviceName.cmb.Text.Trim <> "" Then
+                Config.DeviceDescription = cmbDeviceName.cmb.Text
             Else
                 MsgBox("Please specify the name for this computer", MsgBoxStyle.Information)
                 Exit Sub
@@ -177,8 +181,8 @@ Public Class frmWiz3
         Config.AutoStartWithWindows = chkAutoStart.Checked
         ' Saved only after every setting above has been assigned.
         Config.Save()
-        ' Set here because picFinish_Click calls this handler directly. That path does not apply
-        ' the OK DialogResult that the designer gives btnFinish.
+        ' Set here, only after the save, for both btnFinish and picFinish_Click, which calls this
+        ' handler directly.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 

@@ -26,6 +26,18 @@ Public Class SetupTests
         Return Config.Load()
     End Function
 
+    ''' <summary>
+    ''' Page 2 as an existing user fills it: signs in instead of registering.
+    ''' </summary>
+    Private Shared Function SignInPage(ByVal name As String) As Action(Of frmWiz2)
+        Return Sub(f)
+                   f.chkNewUser.Checked = False
+                   Type(f.txtUsername, name)
+                   Type(f.txtPW, "pass" & name)
+                   f.btnNext.PerformClick()
+               End Sub
+    End Function
+
     <Fact>
     Public Sub WizardRegistersANewUserAndDeviceAndTheNextStartReadsTheSavedConfiguration()
         Dim name As String = FreshName("wizard")
@@ -61,12 +73,7 @@ Public Class SetupTests
                                       f.cmbDeviceName.cmb.SelectedIndex = 0
                                       f.btnFinish.PerformClick()
                                   End Sub)
-            Assert.True(RunWizard(ui, Sub(f)
-                                          f.chkNewUser.Checked = False
-                                          Type(f.txtUsername, name)
-                                          Type(f.txtPW, "pass" & name)
-                                          f.btnNext.PerformClick()
-                                      End Sub))
+            Assert.True(RunWizard(ui, SignInPage(name)))
         End Using
         Config.DeviceDescription = Nothing
 
@@ -74,6 +81,32 @@ Public Class SetupTests
 
         Assert.Equal(name, Config.Username)
         Assert.Equal(name & "pc", Config.DeviceDescription)
+    End Sub
+
+    <Fact>
+    Public Sub WizardRegistersANewComputerOfNoChosenTypeOnceTheServerAnswersAndStaysOpenUntilThen()
+        Dim name As String = NewUser("newdevice")
+        Dim afterFailure As DialogResult
+        Try
+            Using ui As New UiScript
+                ui.OnOpen(Of frmWiz3)(Sub(f)
+                                          f.txtDeviceName.Text = "den"
+                                          Config.Proxy = Unreachable
+                                          f.btnFinish.PerformClick()
+                                          afterFailure = f.DialogResult
+                                          Config.Proxy = ""
+                                          f.btnFinish.PerformClick()
+                                      End Sub)
+                Assert.True(RunWizard(ui, SignInPage(name)))
+
+                Assert.Equal("Unable to get the devices list", ui.Messages.Single())
+            End Using
+        Finally
+            Config.Proxy = ""
+        End Try
+        Assert.Equal(DialogResult.None, afterFailure)
+        Assert.Equal("den", Config.DeviceDescription)
+        Assert.Contains("den", Server().GetAllDevices(name).Tables(0).Rows.Cast(Of DataRow)().Select(Function(row) CStr(row("DeviceName"))))
     End Sub
 
     <Fact>
@@ -121,5 +154,30 @@ Public Class SetupTests
             Assert.Equal(DialogResult.Cancel, signIn.ShowDialog())
         End Using
         Assert.Equal("Incorrect user or password", shown)
+    End Sub
+
+    ''' <summary>
+    ''' A proxy on a port of this machine where nothing listens: the server is unreachable.
+    ''' </summary>
+    Private Const Unreachable As String = "http://127.0.0.1:9/"
+
+    <Fact>
+    Public Sub SignInTriesAgainWhileTheServerIsUnreachableAndTheTrayMenusExitEndsIt()
+        SignIn(NewUser("offline"))
+        Try
+            Using ui As New UiScript, signIn As New frmUserPW
+                Config.Proxy = Unreachable
+                ui.OnOpen(Of frmUserPW)(Sub(f) Config.Proxy = "")
+                Assert.Equal(DialogResult.OK, signIn.ShowDialog())
+            End Using
+        Finally
+            Config.Proxy = ""
+        End Try
+
+        Config.Password = "wrongpass"
+        Using ui As New UiScript, signIn As New frmUserPW
+            ui.OnOpen(Of frmUserPW)(Sub(f) f.cntxtExit.PerformClick())
+            Assert.Equal(DialogResult.Cancel, signIn.ShowDialog())
+        End Using
     End Sub
 End Class
