@@ -45,6 +45,7 @@ Public Class clsDownloader
 
         ' length of the chunk to download 
         Dim l_ChunkLen As Integer
+        Dim rp As System.Net.WebResponse
 
         ' build new request to the file 
 
@@ -52,7 +53,7 @@ Public Class clsDownloader
         Try
 
             Dim sender As System.Net.WebRequest = System.Net.WebRequest.Create(sURL)
-            Dim rp As System.Net.WebResponse = sender.GetResponse()
+            rp = sender.GetResponse()
 
             Dim iStream As IO.Stream = rp.GetResponseStream()
             ' ContentLength is -1 when the server sends no length, so handlers must allow for
@@ -95,7 +96,10 @@ Public Class clsDownloader
         Catch ex As Exception
             Throw ex
         Finally
-
+            ' Closing the response also closes its stream; both are already closed after a
+            ' complete download.
+            fStream.Close()
+            If rp IsNot Nothing Then rp.Close()
         End Try
     End Sub
 

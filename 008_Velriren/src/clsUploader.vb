@@ -44,14 +44,16 @@ Public Class clsUploader
             Throw webex
             'It will jump to finally block
         Finally
-            rStrm.Write(bytearr, 0, bytearr.Length)
-            rStrm.Close()
+            If rStrm IsNot Nothing Then
+                rStrm.Write(bytearr, 0, bytearr.Length)
+                rStrm.Close()
+            End If
         End Try
 
         Try
             hwrequest.AllowAutoRedirect = True
-            Dim GResp As WebResponse = hwrequest.GetResponse()
-
+            hwrResponse = hwrequest.GetResponse()
+            UploadVDir = True
 
         Catch webex As WebException
             Throw (webex)
@@ -161,13 +163,16 @@ Public Class clsUploader
             Throw webex
             'It will jump to finally block
         Finally
-            rStrm.Write(bytearr, 0, bytearr.Length)
-            rStrm.Close()
+            If rStrm IsNot Nothing Then
+                rStrm.Write(bytearr, 0, bytearr.Length)
+                rStrm.Close()
+            End If
         End Try
 
         Try
             hwrequest.AllowAutoRedirect = True
-            Dim GResp As WebResponse = hwrequest.GetResponse()
+            hwrResponse = hwrequest.GetResponse()
+            UploadVDir = True
 
         Catch webex As WebException
             Throw (webex)

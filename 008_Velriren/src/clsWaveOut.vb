@@ -24,7 +24,7 @@ Public Class clsWaveOut
     ''' Declare defaults to ANSI marshalling, matching the sndPlaySoundA entry point; path
     ''' characters outside the system code page do not survive.
     ''' </summary>
-    Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Long) As Long
+    Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
 
     Private Declare Function waveInOpen& Lib "winmm.dll" (ByVal lphWaveIn As Long, ByVal uDeviceID As Long, lpFormat As WAVEFORMAT, ByVal dwCallback As Long, ByVal dwInstance As Long, ByVal dwFlags As Long)
     ''' <summary>

@@ -76,7 +76,9 @@ Public Class frmInstallGames
         For Each r In DS.Tables(0).Rows
             If lstGames.lst.Items.Item(lstGames.lst.SelectedIndex) = r("GameName") Then
                 sURL = "http://www.gamehost.example/games/" & r("AssmblyName")
-                sAsmName = r("AssmblyName")
+                ' Only the file name is kept, so the game lands in the games folder whatever
+                ' folders the server's name holds.
+                sAsmName = Path.GetFileName(CStr(r("AssmblyName")).Replace("\", "/"))
                 Exit For
             End If
         Next

@@ -4,9 +4,9 @@ Public Class frmNewMessage
 
     Public Property Subject() As String
         Get
-            ' Skips the first 8 characters of the box, so it throws if the subject text is shorter
-            ' than that.
-            Return txtSubject.Text.Substring(8)
+            ' Skips the 9 characters of the "Subject: " prefix the setter adds, so it throws if the
+            ' subject text is shorter than that.
+            Return txtSubject.Text.Substring(9)
         End Get
         Set(ByVal Value As String)
             txtSubject.Text = "Subject: " & Value
@@ -82,9 +82,10 @@ Public Class frmNewMessage
             Try
                 If up.Upload(lvFiles.lst.Items(i).SubItems(1).Text, NewName) Then
                     ' Builds "name;serverName@" for each uploaded file, e.g.
-                    ' "a.txt;PC1<ticks>a.txt@". A failed upload adds nothing here, but fileID(i)
-                    ' below still receives NewName.
+                    ' "a.txt;PC1<ticks>a.txt@". A failed upload adds nothing here and leaves
+                    ' fileID(i) blank, so the message claims only the files that were uploaded.
                     str = str & arr(arr.Length - 1) & ";" & NewName & "@"
+                    fileID(i) = NewName
                 Else
                     MsgBox("Can not upload file " & lvFiles.lst.Items(i).Text, MsgBoxStyle.Critical)
                 End If
@@ -93,7 +94,6 @@ Public Class frmNewMessage
             End Try
 
             up = Nothing
-            fileID(i) = NewName
         Next
         Return str
     End Function
@@ -210,11 +210,11 @@ Public Class frmNewMessage
                 Dim AdditionalData As String
                 Dim ID As Long = SendMessage(Velriren.GLServer.MessageTypeEnum.Email, Usr, txtSubject.Text, BodyArr, FilesArr, AdditionalData)
                 If ID <= 0 Then
-                    MsgBox("Unable to send message to " & Me.Recepient & ": " & AdditionalData, MsgBoxStyle.Critical)
+                    MsgBox("Unable to send message to " & Usr & ": " & AdditionalData, MsgBoxStyle.Critical)
                     ' On the first failed recipient, all uploaded files are removed and later
                     ' recipients are skipped. Recipients already sent keep their message.
                     For Each sfle As String In IDs
-                        If sfle.Trim <> "" Then DeleteFileFromServer(sfle)
+                        If sfle <> "" Then DeleteFileFromServer(sfle)
                     Next
                     Exit Sub
                 Else

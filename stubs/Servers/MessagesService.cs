@@ -155,7 +155,7 @@ namespace Servers
                 case "AttachFilesToMessage":
                     {
                         Message message = FindMessage(r.Number("MessageID"));
-                        string[] files = r.Items("FilesID"), unknown = files.Where(f => !File.Exists(FilePath(f))).ToArray();
+                        string[] files = r.Items("FilesID").Where(f => !string.IsNullOrEmpty(f)).ToArray(), unknown = files.Where(f => !File.Exists(FilePath(f))).ToArray();
                         message.Files.AddRange(files.Except(unknown));
                         return r.Result(unknown.Length == 0, "ErrMessage", unknown.Length == 0 ? "" : "Unknown files: " + string.Join(", ", unknown));
                     }

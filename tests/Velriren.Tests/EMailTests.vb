@@ -34,6 +34,24 @@ Public Class EMailTests
     End Sub
 
     <Fact>
+    Public Sub AnAttachmentThatCannotBeUploadedIsReportedAndNotClaimedByTheMessage()
+        Dim reader As String = NewUser("reader")
+        SignIn(NewUser("writer"))
+        Dim gone As String = Attachment("gone.txt", "moved away")
+        Using ui As New UiScript, message As New frmNewMessage
+            message.Show()
+            message.txtTo.Text = reader & ";"
+            message.txtSubject.Text = "Notes"
+            message.AdditionalData = gone & ";" & Attachment("kept.txt", "kept")
+            IO.File.Delete(gone)
+            Fire.Raise(message.picSend, "Click")
+
+            Assert.StartsWith("Can not upload attachment: ", ui.Messages.Single())
+        End Using
+        Assert.StartsWith("kept.txt;", CStr(Inbox(reader).Single()("AdditionalData")))
+    End Sub
+
+    <Fact>
     Public Sub AMessageWithNeitherSubjectNorBodyIsNotSent()
         Dim reader As String = NewUser("reader")
         SignIn(NewUser("writer"))
