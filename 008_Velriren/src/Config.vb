@@ -30,34 +30,34 @@ Public Class Config
 
     Private Shared Sub AddCurrentKey(ByVal name As String, ByVal path As String)
         Try
-            Dim reg As Microsoft.Win32.RegistryKey
             ' Any registry failure is ignored, so AutoStartWithWindows can still read the old
             ' state after a set. CreateSubKey opens the Run key, or makes it where it is missing,
             ' as in Mono's registry.
-            reg = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-            reg.SetValue(name, path)
+            Using reg As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+                reg.SetValue(name, path)
+            End Using
         Catch ex As Exception
         End Try
     End Sub
 
     Private Shared Sub RemoveCurrentKey(ByVal name As String)
         Try
-            Dim reg As Microsoft.Win32.RegistryKey
-            reg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            reg.DeleteValue(name, False)
+            Using reg As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+                reg.DeleteValue(name, False)
+            End Using
         Catch ex As Exception
         End Try
     End Sub
 
     Private Shared Function KeyExist(ByVal name As String) As Boolean
         Try
-            Dim reg As Microsoft.Win32.RegistryKey
-            reg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            If reg.GetValue(name) Is Nothing Then
-                Return False
-            Else
-                Return True
-            End If
+            Using reg As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+                If reg.GetValue(name) Is Nothing Then
+                    Return False
+                Else
+                    Return True
+                End If
+            End Using
 
         Catch ex As Exception
             ' Any error while reading the Run key counts as not registered.

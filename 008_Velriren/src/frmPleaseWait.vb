@@ -22,7 +22,7 @@ Public Class frmPleaseWait
         Do While Width >= 10 And Height >= 10
             Size = New Size(Width - 4, Height - 2)
             Location = New Point(Location.X + inc, Location.Y + 10)
-            If Opacity > 10 Then Opacity = Opacity - 5
+            If Opacity > 0.1 Then Opacity = Opacity - 0.05
             Refresh()
         Loop
         Opacity = 0
@@ -56,12 +56,14 @@ Public Class frmPleaseWait
             AnimateMinimizing()
             NotifyIcon1.ContextMenu = cmIcon
         Catch ex As Exception
+            MsgBox("Velriren could not start: " & ex.Message, MsgBoxStyle.Critical)
             Me.Close()
         End Try
     End Sub
 
     Private Sub NotifyIcon1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseClick
-        MainForm.AnimateMaximizing()
+        ' The right button opens the icon's menu only.
+        If e.Button = MouseButtons.Left Then MainForm.AnimateMaximizing()
     End Sub
 
     Private Sub mnuIconShow_Click(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -2,8 +2,7 @@ Public Class frmSetPW
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim toWrite As String
-        ' Only the trimmed text is compared here, while the untrimmed text is what gets sent to
-        ' the server below.
+        ' The trimmed text is compared here and sent to the server below.
         If Me.txtoldPass.Text.Trim() <> Config.Password Then
             MsgBox("Your old password is incorrect", MsgBoxStyle.Critical)
             Exit Sub
@@ -30,7 +29,7 @@ Public Class frmSetPW
         ' Whatever UpdateCode leaves in toWrite is shown as the reason when it returns False.
         toWrite = ""
         Try
-            If (GLServer.UpdateCode(Config.Username, Me.txtoldPass.Text, Me.txtPassword.Text, toWrite)) Then
+            If (GLServer.UpdateCode(Config.Username, Me.txtoldPass.Text.Trim(), Me.txtPassword.Text, toWrite)) Then
                 MsgBox("Password changed", MsgBoxStyle.Information)
                 ' Saved only after the server accepts the change. On a False result or an
                 ' exception the stored password stays as it was, so the old one still passes the

@@ -159,6 +159,7 @@ Public Class frmUsers
             MsgBox("Unable to get users list: " & ex.Message, MsgBoxStyle.Critical)
             Me.DialogResult = System.Windows.Forms.DialogResult.Abort
             Me.Close()
+            Exit Sub
         End Try
         Try
             Dim tmpRow As DataRow
@@ -202,6 +203,7 @@ Public Class frmUsers
             mainBrush = Brushes.Black
         End If
         e.Graphics.DrawString(CType(Me.lstSearch.Items(e.Index), String).Remove(0, 1), tmpFont, mainBrush, e.Bounds.X, e.Bounds.Y)
+        tmpFont.Dispose()
     End Sub
     Private Sub lstUsers_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstUsers.SelectedValueChanged
         If Me.lstUsers.SelectedIndex > -1 Then
@@ -247,6 +249,7 @@ Public Class frmUsers
             mainBrush = Brushes.Black
         End If
         e.Graphics.DrawString(CType(Me.lstUsers.Items(e.Index), String).Remove(0, 1), tmpFont, mainBrush, e.Bounds.X, e.Bounds.Y)
+        tmpFont.Dispose()
     End Sub
     ''' <summary>
     ''' btnOK has no DialogResult set in the designer, so a click with nothing selected leaves the
