@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports RoundTextBox
 
 Public Class frmUserPW
