@@ -195,8 +195,9 @@ Public Class Config
                 DS.ReadXml(FileLocation)
             Catch ex As Exception
                 MsgBox("Unable to load the configuration file: " & ex.Message, MsgBoxStyle.Critical)
-                ' If the wizard is accepted, the loop below still reads whatever rows were loaded.
-                If SetDefaults() = False Then Return False
+                ' A failed read may leave no Configuration table, so, as with no file, the wizard
+                ' alone decides the result.
+                Return SetDefaults()
             End Try
         Else
             If SetDefaults() = False Then Return False
