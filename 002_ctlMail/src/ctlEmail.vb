@@ -55,7 +55,7 @@ Public Class ctlEMail
         If Not IsDBNull(DR.Item(5)) Then _importance = DR.Item(5)
         ' Each call adds the label handlers again, so a second call on one instance makes a label
         ' click raise the event twice.
-        AddEventHanlers()
+        AddEventHandlers()
     End Sub
 
     Public Overrides ReadOnly Property ctlType() As String
@@ -80,7 +80,7 @@ Public Class ctlEMail
     ''' <summary>
     ''' Child labels do not pass their clicks to the row, so each one is routed to the row handlers.
     ''' </summary>
-    Sub AddEventHanlers()
+    Sub AddEventHandlers()
 
         AddHandler lblSubject.Click, AddressOf Me.ctlEMail_Click
         AddHandler From.Click, AddressOf Me.ctlEMail_Click
