@@ -14,15 +14,14 @@ Partial Public Class ctlGame
         Me.Subject = DR.Item(0).ToString.ToLower.Replace("newgameinvitation:", "")
         ' The date is formatted with the current culture.
         Me.lblSentOn.Text = CStr(CDate(DR.Item("SentDate")))
-        Dim Temp As String = Me.Subject
         ' Subject must hold at least four "~"-separated fields, or this index throws. For
         ' "x~y~chess~bob", the game is "chess" and the invitee is "bob".
-        Dim GameToInvite As String = Temp.Split("~")(3)
+        Dim Invitees As String = Me.Subject.Split("~")(3)
         Me.ID = DR.Item(3)
-        Me.lblSubject.Text = CStr(DR.Item("Sender")) & " is inviting " & GameToInvite & " to play " & Me.Subject.Replace("newgameinvitation:", "").Split("~")(2)
+        Me.lblSubject.Text = CStr(DR.Item("Sender")) & " is inviting " & Invitees & " to play " & Me.Subject.Replace("newgameinvitation:", "").Split("~")(2)
         Me.Advertisment = DR.Item(6)
         Me._importance = DR.Item("Importance")
-        Call AddEventHanlers()
+        Call AddEventHandlers()
     End Sub
 
     Public Overrides ReadOnly Property ctlType() As String
@@ -34,7 +33,7 @@ Partial Public Class ctlGame
     Public Overrides Sub Create(ByVal DR As System.Data.DataRow)
     End Sub
 
-    Sub AddEventHanlers()
+    Sub AddEventHandlers()
     End Sub
 
     Private Sub picOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picOK.Click
