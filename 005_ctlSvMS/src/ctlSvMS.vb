@@ -42,7 +42,7 @@ Public Class ctlSvMS
         _importance = DR(5)
         ' Label clicks are reported only once a header has been created, because the handlers are
         ' wired here.
-        AddEventHanlers()
+        AddEventHandlers()
     End Sub
 
     Public Overrides ReadOnly Property ctlType() As String
@@ -58,39 +58,39 @@ Public Class ctlSvMS
 
     End Sub
 
-    Private Sub ctlEMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click
+    Private Sub ctlSvMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click
         Me.Raise(CTLBO.BOCTL.EventsTypes.SingleClicked, Me, Me.ID)
     End Sub
 
-    Private Sub ctlEMail_DblClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.DoubleClick
+    Private Sub ctlSvMS_DblClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.DoubleClick
         Me.Raise(CTLBO.BOCTL.EventsTypes.DoubleClicked, Me, Me.ID)
     End Sub
 
-    Private Sub ctlEMail_btnDeletedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctlSvMS_btnDeletedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Raise(CTLBO.BOCTL.EventsTypes.btnDeletedClicked, Me, Me.ID)
     End Sub
 
-    Public Sub AddEventHanlers()
-        AddHandler lblSubject.Click, AddressOf Me.ctlEMail_Click
-        AddHandler From.Click, AddressOf Me.ctlEMail_Click
-        AddHandler Label1.Click, AddressOf Me.ctlEMail_Click
-        AddHandler Label2.Click, AddressOf Me.ctlEMail_Click
-        AddHandler Label3.Click, AddressOf Me.ctlEMail_Click
-        AddHandler lblSender.Click, AddressOf Me.ctlEMail_Click
-        AddHandler lblSentOn.Click, AddressOf Me.ctlEMail_Click
-        AddHandler lblSubject.DoubleClick, AddressOf Me.ctlEMail_DblClick
-        AddHandler From.DoubleClick, AddressOf Me.ctlEMail_DblClick
-        AddHandler Label1.DoubleClick, AddressOf Me.ctlEMail_DblClick
-        AddHandler Label2.DoubleClick, AddressOf Me.ctlEMail_DblClick
-        AddHandler Label3.DoubleClick, AddressOf Me.ctlEMail_DblClick
-        AddHandler lblSender.DoubleClick, AddressOf Me.ctlEMail_DblClick
-        AddHandler lblSentOn.DoubleClick, AddressOf Me.ctlEMail_DblClick
+    Public Sub AddEventHandlers()
+        AddHandler lblSubject.Click, AddressOf Me.ctlSvMS_Click
+        AddHandler From.Click, AddressOf Me.ctlSvMS_Click
+        AddHandler Label1.Click, AddressOf Me.ctlSvMS_Click
+        AddHandler Label2.Click, AddressOf Me.ctlSvMS_Click
+        AddHandler Label3.Click, AddressOf Me.ctlSvMS_Click
+        AddHandler lblSender.Click, AddressOf Me.ctlSvMS_Click
+        AddHandler lblSentOn.Click, AddressOf Me.ctlSvMS_Click
+        AddHandler lblSubject.DoubleClick, AddressOf Me.ctlSvMS_DblClick
+        AddHandler From.DoubleClick, AddressOf Me.ctlSvMS_DblClick
+        AddHandler Label1.DoubleClick, AddressOf Me.ctlSvMS_DblClick
+        AddHandler Label2.DoubleClick, AddressOf Me.ctlSvMS_DblClick
+        AddHandler Label3.DoubleClick, AddressOf Me.ctlSvMS_DblClick
+        AddHandler lblSender.DoubleClick, AddressOf Me.ctlSvMS_DblClick
+        AddHandler lblSentOn.DoubleClick, AddressOf Me.ctlSvMS_DblClick
 
 
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        ctlEMail_btnDeletedClick(sender, e)
+        ctlSvMS_btnDeletedClick(sender, e)
     End Sub
 
 End Class
