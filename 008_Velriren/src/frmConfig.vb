@@ -55,7 +55,7 @@ Public Class frmConfig
 
     Private Sub picChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picChange.Click
         ' The thread is started and never joined; it runs alongside the modal dialog.
-        Dim td As New System.Threading.Thread(AddressOf UpdatePrioriry)
+        Dim td As New System.Threading.Thread(AddressOf UpdatePriority)
         td.Start()
         Dim f As New frmSetPW
         f.ShowDialog()
@@ -94,7 +94,7 @@ Public Class frmConfig
 
 
     Private Sub picSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSave.Click
-        Dim td As New System.Threading.Thread(AddressOf UpdatePrioriry)
+        Dim td As New System.Threading.Thread(AddressOf UpdatePriority)
         td.Start()
 
         ' The save logic lives only in btnSave_Click, so both save controls stay in step.

@@ -64,7 +64,7 @@ Public Class frmGamePending
         picCancel.Image = picCancelHover.Image
     End Sub
     Private Sub picStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picStart.Click
-        Dim priorityThread As New System.Threading.Thread(AddressOf mdlHelper.UpdatePrioriry)
+        Dim priorityThread As New System.Threading.Thread(AddressOf mdlHelper.UpdatePriority)
         priorityThread.Start()
 
 

@@ -446,7 +446,7 @@ Public Class frmGames
     Private Sub picOKNormal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSendNormal.Click
     End Sub
     Private Sub picSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picSend.Click
-        Dim oPollThread As New System.Threading.Thread(AddressOf UpdatePrioriry)
+        Dim oPollThread As New System.Threading.Thread(AddressOf UpdatePriority)
         oPollThread.Start()
         If lstGames.lst.SelectedItem Is Nothing Then Exit Sub
         Dim g As GameDSK.GameBO = CTLS.GetGame(lstGames.lst.Items(lstGames.lst.SelectedIndex))

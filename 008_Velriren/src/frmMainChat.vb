@@ -603,7 +603,7 @@ Public Class frmMainChat
 
     Private Sub picSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSend.Click
 
-        Dim t As New Thread(AddressOf UpdatePrioriry)
+        Dim t As New Thread(AddressOf UpdatePriority)
         t.Start()
 
 
@@ -958,7 +958,7 @@ Public Class frmMainChat
 
 
     Private Sub UpdateStatus()
-        Dim t As New Thread(AddressOf UpdatePrioriry)
+        Dim t As New Thread(AddressOf UpdatePriority)
         t.Start()
 
 

@@ -175,7 +175,7 @@ Public Class frmNewMessage
 
     Private Sub picSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSend.Click
         ' Started before any checks, so it runs even when the send is abandoned below.
-        Dim thr As New System.Threading.Thread(AddressOf UpdatePrioriry)
+        Dim thr As New System.Threading.Thread(AddressOf UpdatePriority)
         thr.Start()
         If txtTo.Text.Trim = "" Then
             ' With no recipient, this opens the contact picker and the user has to send again.

@@ -462,9 +462,9 @@ Public Class frmUsers
     End Sub
 
     Private Sub picOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picOK.Click
-        ' Starts mdlHelper.UpdatePrioriry on its own thread without waiting for it, then closes as
+        ' Starts mdlHelper.UpdatePriority on its own thread without waiting for it, then closes as
         ' btnOK would.
-        Dim GLThread As New System.Threading.Thread(AddressOf mdlHelper.UpdatePrioriry)
+        Dim GLThread As New System.Threading.Thread(AddressOf mdlHelper.UpdatePriority)
         GLThread.Start()
         btnOK_Click(sender, e)
     End Sub

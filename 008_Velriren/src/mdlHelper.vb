@@ -74,7 +74,7 @@ Module mdlHelper
     ''' Tells the server this device is the one in use, which also marks the user as online. Runs on
     ''' its own thread, so a failure is ignored; the next call tries again.
     ''' </summary>
-    Public Sub UpdatePrioriry()
+    Public Sub UpdatePriority()
         Try
             MessagesServer().SetDevicePriority(Config.UID, Config.DeviceDescription)
         Catch ex As Exception
