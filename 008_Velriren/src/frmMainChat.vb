@@ -136,7 +136,7 @@ Public Class frmMainChat
         Me.Size = New Size(800, 600)
         pnlBlackDown.Size = New Size(Me.Width + 10, AdsPanel.Height + 20)
         addUpdateTime = DateTime.MinValue
-        SetCOntrolsToConfigurationSettings()
+        SetControlsToConfigurationSettings()
 
         txtTo.txt.ReadOnly = True
 
@@ -151,7 +151,7 @@ Public Class frmMainChat
         txtNewMSG.Focus()
     End Sub
 
-    Private Sub SetCOntrolsToConfigurationSettings()
+    Private Sub SetControlsToConfigurationSettings()
         mnuToolsAlwaysOnTop.Checked = Config.ChatAlwaysOnTop
         Me.AlwaysOnTop = Config.ChatAlwaysOnTop
 
@@ -219,7 +219,7 @@ Public Class frmMainChat
         End If
 
         Dim msgHasToBeShownInEmail As Boolean
-        Dim msgHeader, msg, dispayMSG As String
+        Dim msgHeader, msg, displayMSG As String
 
         If txtMSGLog.Text.Trim = "" Then
             FirstTimeIn = True
@@ -228,7 +228,7 @@ Public Class frmMainChat
 
         msgHasToBeShownInEmail = False
 
-        dispayMSG = ""
+        displayMSG = ""
         msg = ""
         msgHeader = ""
         Dim senderName As String = ""
@@ -236,42 +236,42 @@ Public Class frmMainChat
         If Config.ChatShowInSameLine = True Then
             If sender.ToLower.Trim = Config.Username Then
                 senderName = "(" & Format(msgTime, "HH:mm") & " me) "
-                dispayMSG = senderName & txt
+                displayMSG = senderName & txt
                 msg = txt
                 msgHeader = senderName
             Else
                 msgHasToBeShownInEmail = True
                 senderName = "(" & Format(msgTime, "HH:mm") & " " & sender.ToUpper & ") "
-                dispayMSG = senderName & txt
+                displayMSG = senderName & txt
                 msg = txt
                 msgHeader = senderName
             End If
         Else
             If sender.ToLower.Trim = Config.Username Then
-                dispayMSG = "(" & Format(msgTime, "HH:mm") & " me) " & vbCrLf & txt & vbCrLf
+                displayMSG = "(" & Format(msgTime, "HH:mm") & " me) " & vbCrLf & txt & vbCrLf
                 msg = txt
             Else
                 msgHasToBeShownInEmail = True
-                dispayMSG = "(" & Format(msgTime, "HH:mm") & " " & sender.ToUpper & ") " & vbCrLf & txt & vbCrLf
+                displayMSG = "(" & Format(msgTime, "HH:mm") & " " & sender.ToUpper & ") " & vbCrLf & txt & vbCrLf
                 msg = txt
             End If
         End If
 
 
-        txtMSGLog.txt.AppendText(vbCrLf & dispayMSG)
+        txtMSGLog.txt.AppendText(vbCrLf & displayMSG)
 
         Try
             Dim y As Integer
-            y = txtMSGLog.Text.Length - (dispayMSG.Length + 1)
+            y = txtMSGLog.Text.Length - (displayMSG.Length + 1)
             If y > 1 Then
                 If FirstTimeIn = True Then
                     txtMSGLog.txt.Find(msg, 0, RichTextBoxFinds.MatchCase)
                 Else
                     If Not msg.Split(vbCrLf).Length = 1 Then
                         msg = msg.Split(vbCrLf)(2)
-                        txtMSGLog.txt.Find(msg, txtMSGLog.Text.Length - (dispayMSG.Length + 1), RichTextBoxFinds.MatchCase)
+                        txtMSGLog.txt.Find(msg, txtMSGLog.Text.Length - (displayMSG.Length + 1), RichTextBoxFinds.MatchCase)
                     Else
-                        txtMSGLog.txt.Find(msg, txtMSGLog.Text.Length - (dispayMSG.Length + 1), RichTextBoxFinds.MatchCase)
+                        txtMSGLog.txt.Find(msg, txtMSGLog.Text.Length - (displayMSG.Length + 1), RichTextBoxFinds.MatchCase)
                     End If
                 End If
 
@@ -301,7 +301,7 @@ Public Class frmMainChat
 
 
         Try
-            txtMSGLog.txt.Find(msgHeader, txtMSGLog.Text.Length - (dispayMSG.Length + msgHeader.Length + 1), RichTextBoxFinds.MatchCase)
+            txtMSGLog.txt.Find(msgHeader, txtMSGLog.Text.Length - (displayMSG.Length + msgHeader.Length + 1), RichTextBoxFinds.MatchCase)
             txtMSGLog.txt.SelectionColor = Color.Black
             txtMSGLog.txt.SelectionFont = New Font(txtMSGLog.txt.Font, FontStyle.Regular)
         Catch ex As Exception
@@ -431,13 +431,13 @@ Public Class frmMainChat
         Try
             Dim dr As DataRow
             Dim userName As String
-            Dim compnayProfession As String
+            Dim fullName As String
 
 
             lstUsers.Items.Clear()
             For Each dr In ds.Tables(0).Rows
-                compnayProfession = IIf(dr.IsNull(3) And dr.IsNull(4), "Unknown", dr(3) & " " & dr(4))
-                userName = dr(1) & "  (" & compnayProfession & ")"
+                fullName = IIf(dr.IsNull(3) And dr.IsNull(4), "Unknown", dr(3) & " " & dr(4))
+                userName = dr(1) & "  (" & fullName & ")"
 
                 If dr.IsNull(2) Then
                     lstUsers.Items.Add("x" & userName)
@@ -534,7 +534,7 @@ Public Class frmMainChat
 
         frmcfg.ShowDialog()
         frmcfg.Dispose()
-        SetCOntrolsToConfigurationSettings()
+        SetControlsToConfigurationSettings()
 
     End Sub
 
@@ -614,7 +614,7 @@ Public Class frmMainChat
 
         Dim MISC(1) As String
         Dim Ref(1) As String
-        Dim strNewMSG As String = ""
+        Dim errorText As String = ""
         MISC(0) = ""
         Ref(0) = ""
 
@@ -658,9 +658,9 @@ Public Class frmMainChat
             For Each i As String In txtTo.Text.Split(";")
                 If Not i.Trim = "" Then
                     Try
-                        If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
-                            If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
-                                If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
+                        If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
+                            If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
+                                If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
                                     Return
                                 End If
                             End If
@@ -677,37 +677,37 @@ Public Class frmMainChat
         For Each i As String In txtTo.Text.Split(";")
             If Not i.Trim = "" Then
                 Try
-                    If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
-                        If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
-                            If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
+                    If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
+                        If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
+                            If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
                                 lastMSGFailed = True
                             End If
                         End If
                     End If
 
-                    If Not strNewMSG.Trim = "" Then
-                        If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
-                            If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
+                    If Not errorText.Trim = "" Then
+                        If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
+                            If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
                                 lastMSGFailed = True
                             End If
                         End If
 
-                        If Not strNewMSG.Trim = "" Then
+                        If Not errorText.Trim = "" Then
                             txtNewMSG.Focus()
                             lastMSGFailed = True
                         End If
                     End If
 
                 Catch ex As Exception
-                    If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
-                        If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
-                            If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
+                    If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
+                        If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
+                            If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
                                 lastMSGFailed = True
                             End If
                         End If
                     End If
-                    If Not strNewMSG.Trim = "" Then
-                        MsgBox("Unable to send the message to " & i.Trim & vbCrLf & strNewMSG, MsgBoxStyle.Critical)
+                    If Not errorText.Trim = "" Then
+                        MsgBox("Unable to send the message to " & i.Trim & vbCrLf & errorText, MsgBoxStyle.Critical)
                         txtNewMSG.Focus()
                         lastMSGFailed = True
                     End If
@@ -720,7 +720,7 @@ Public Class frmMainChat
         If Not lastMSGFailed Then
 
             Try
-                If SendMessage(GLServer.MessageTypeEnum.Chat, Config.Username, txtNewMSG.Text.Replace(vbCrLf, " "), MISC, Ref, strNewMSG) = 0 Then
+                If SendMessage(GLServer.MessageTypeEnum.Chat, Config.Username, txtNewMSG.Text.Replace(vbCrLf, " "), MISC, Ref, errorText) = 0 Then
                     If Config.ChatShowInSameLine Then
                         txtMSGLog.Text &= vbCrLf & "(" & Format(System.DateTime.Now, "HH:mm") & " to " & txtTo.Text.Replace(";", " ") & ") " & txtNewMSG.Text
                     Else
@@ -728,7 +728,7 @@ Public Class frmMainChat
                     End If
                 End If
 
-                If Not strNewMSG.Trim = "" Then
+                If Not errorText.Trim = "" Then
                     If Config.ChatShowInSameLine Then
                         txtMSGLog.Text &= vbCrLf & "(" & Format(System.DateTime.Now, "HH:mm") & " to " & txtTo.Text.Replace(";", " ") & ") " & txtNewMSG.Text
                     Else
@@ -964,7 +964,7 @@ Public Class frmMainChat
 
         Dim MISC(1) As String
         Dim Ref(1) As String
-        Dim strNewMSG As String = ""
+        Dim errorText As String = ""
         MISC(0) = ""
         Ref(0) = ""
         Dim recipient As String = txtTo.Text
@@ -978,7 +978,7 @@ Public Class frmMainChat
         strAction = "!!@@##@@!!@@##"
         For Each i As String In txtTo.Text.Split(";")
             Try
-                If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, strNewMSG) = 0 Then
+                If SendMessage(GLServer.MessageTypeEnum.Chat, i, strAction, MISC, Ref, errorText) = 0 Then
                 End If
             Catch ex As Exception
             End Try

@@ -3,8 +3,8 @@ Imports Velriren.GLServer
 ''' <summary>
 ''' Contacts dialog. Every item in lstUsers and lstSearch is a string whose first character is a
 ''' status marker, "a" for online and "x" for offline. The drawing, selection and add/remove code
-''' all drop it with Remove(0, 1). Friend items read "name  (company)" and search items read "name:
-''' company (column 5)", so names are cut at the first "(" or ":" respectively.
+''' all drop it with Remove(0, 1). Friend items read "name  (first last)" and search items read
+''' "name:  first last (country)", so names are cut at the first "(" or ":" respectively.
 ''' </summary>
 Public Class frmUsers
 
@@ -26,8 +26,8 @@ Public Class frmUsers
     Private allUsersCounter As Integer
     ''' <summary>
     ''' Names picked in both lists, each followed by ";", keeping the first occurrence and dropping
-    ''' duplicates. Example: friend "aBob  (Acme)" plus search results "aBob:  Acme" and "xAnn:
-    ''' Unknown" give "Bob;Ann;". With nothing selected the result is ";".
+    ''' duplicates. Example: friend "aBob  (Bob Lee)" plus search results "aBob:  Bob Lee" and
+    ''' "xAnn:  Unknown" give "Bob;Ann;". With nothing selected the result is ";".
     ''' </summary>
     Public ReadOnly Property SelectedUser() As String
         Get
@@ -81,9 +81,9 @@ Public Class frmUsers
     End Sub
     ''' <summary>
     ''' Rebuilds lstUsers from the service. Columns used: 1 is the name, 2 is the last-seen time
-    ''' (null means offline), and 3 and 4 are company parts joined by a space, shown as "Unknown"
-    ''' only when both are null. If the call fails the dialog closes with DialogResult.Abort, so the
-    ''' caller must handle Abort as well as OK and Cancel.
+    ''' (null means offline), and 3 and 4 are the first and last name joined by a space, shown
+    ''' as "Unknown" only when both are null. If the call fails the dialog closes with
+    ''' DialogResult.Abort, so the caller must handle Abort as well as OK and Cancel.
     ''' </summary>
     Private Sub GetFriends()
         Me.Cursor = Cursors.WaitCursor
@@ -111,12 +111,12 @@ Public Class frmUsers
         End Try
         Try
             Dim tmpRow As DataRow
-            Dim tmpCompany As String
+            Dim tmpFullName As String
             Dim tmpUser As String
             Dim tmpTime As DateTime
             For Each tmpRow In tables.Tables(0).Rows
-                tmpCompany = IIf(tmpRow.IsNull(3) And tmpRow.IsNull(4), "Unknown", tmpRow.Item(3) & " " & tmpRow.Item(4))
-                tmpUser = tmpRow.Item(1) & "  (" & tmpCompany & ")"
+                tmpFullName = IIf(tmpRow.IsNull(3) And tmpRow.IsNull(4), "Unknown", tmpRow.Item(3) & " " & tmpRow.Item(4))
+                tmpUser = tmpRow.Item(1) & "  (" & tmpFullName & ")"
                 If tmpRow.IsNull(2) = True Then
                     Me.lstUsers.Items.Add("x" & tmpUser)
                 Else
@@ -306,14 +306,14 @@ Public Class frmUsers
         End If
         Try
             Dim tmpRow As DataRow
-            Dim tmpCompany As String
+            Dim tmpFullName As String
             Dim tmpUser As String
             Dim tmpTime As DateTime
             For Each tmpRow In Me.Users.Tables(0).Rows
-                tmpCompany = IIf(tmpRow.IsNull(3) And tmpRow.IsNull(4), "Unknown", tmpRow.Item(3) & " " & tmpRow.Item(4))
+                tmpFullName = IIf(tmpRow.IsNull(3) And tmpRow.IsNull(4), "Unknown", tmpRow.Item(3) & " " & tmpRow.Item(4))
                 ' Search items put ":" after the name so SelectedUser and cntxAdd_Click can cut
                 ' the name there. Column 5, when present, is added in parentheses.
-                tmpUser = tmpRow.Item(1) & ":  " & tmpCompany & IIf(tmpRow.IsNull(5), "", " (" & tmpRow.Item(5) & ")")
+                tmpUser = tmpRow.Item(1) & ":  " & tmpFullName & IIf(tmpRow.IsNull(5), "", " (" & tmpRow.Item(5) & ")")
                 If tmpRow.IsNull(2) = True Then
                     Me.lstSearch.Items.Add("x" & tmpUser)
                 Else
