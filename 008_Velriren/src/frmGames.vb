@@ -74,7 +74,7 @@ Public Class frmGames
     Private Sub GameCanceled() Handles PendingForm.ForceCancel
         SendGameCancelation()
     End Sub
-    Private Sub GameForceinglyStart() Handles PendingForm.ForceStart
+    Private Sub GameForcedStart() Handles PendingForm.ForceStart
         StartGame()
     End Sub
     Public Sub HandleNewGameData(ByVal args As String, ByVal Sender As String, ByVal DateAndTime As Date, ByVal MessageID As String, ByVal AddName As String)
@@ -443,11 +443,11 @@ Public Class frmGames
             .Dispose()
         End With
     End Sub
-    Private Sub picOKNormal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSendNormal.Click
+    Private Sub picSendNormal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSendNormal.Click
     End Sub
     Private Sub picSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picSend.Click
-        Dim oPollThread As New System.Threading.Thread(AddressOf UpdatePriority)
-        oPollThread.Start()
+        Dim priorityThread As New System.Threading.Thread(AddressOf UpdatePriority)
+        priorityThread.Start()
         If lstGames.lst.SelectedItem Is Nothing Then Exit Sub
         Dim g As GameDSK.GameBO = CTLS.GetGame(lstGames.lst.Items(lstGames.lst.SelectedIndex))
         ' Counts exclude the local user. With min 2 and max 4, one to three names pass both
@@ -599,7 +599,7 @@ Public Class frmGames
     End Sub
 
     Private Sub tmrChangeColor_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrChangeColor.Tick
-        Static i As Integer = 50
+        Static r As Integer = 50
         Static g As Integer = 50
         Static b As Integer = 100
         Static up As Boolean
@@ -615,20 +615,20 @@ Public Class frmGames
         End If
         If up Then
             b += 10
-            i += 5
+            r += 5
             g += 5
         Else
             b -= 10
-            i -= 5
+            r -= 5
             g -= 5
         End If
 
-        If i < 10 Then i = 10
+        If r < 10 Then r = 10
         If g < 10 Then g = 10
-        If i > 250 Then i = 250
+        If r > 250 Then r = 250
         If g > 250 Then g = 250
 
-        lnkGetMoreGames.LinkColor = Color.FromArgb(i, g, b)
-        lnkGetMoreGames.VisitedLinkColor = Color.FromArgb(i, g, b)
+        lnkGetMoreGames.LinkColor = Color.FromArgb(r, g, b)
+        lnkGetMoreGames.VisitedLinkColor = Color.FromArgb(r, g, b)
     End Sub
 End Class
