@@ -12,7 +12,7 @@ Public Class frmNewMessage
             txtSubject.Text = "Subject: " & Value
         End Set
     End Property
-    Public Property Recepient() As String
+    Public Property Recipient() As String
         Get
             Return txtTo.Text
         End Get
@@ -51,7 +51,6 @@ Public Class frmNewMessage
         itm.Text = Text
         ' Sub-item 1 holds the full path that UploadAttachments reads from disk.
         itm.SubItems.Add(Text)
-        Dim Icon As New clsIcon
 
         ImageList.ImageSize = New Size() With {.Height = 16, .Width = 16}
         ImageList.TransparentColor = Color.Black
@@ -97,7 +96,7 @@ Public Class frmNewMessage
         Next
         Return str
     End Function
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
@@ -205,12 +204,10 @@ Public Class frmNewMessage
 
         For Each Usr As String In txtTo.Text.Split(";")
             If Usr.Trim <> "" Then
-                ' This local hides the AdditionalData property inside the loop. It receives the
-                ' error text when sending fails.
-                Dim AdditionalData As String
-                Dim ID As Long = SendMessage(Velriren.GLServer.MessageTypeEnum.Email, Usr, txtSubject.Text, BodyArr, FilesArr, AdditionalData)
+                Dim errorText As String
+                Dim ID As Long = SendMessage(Velriren.GLServer.MessageTypeEnum.Email, Usr, txtSubject.Text, BodyArr, FilesArr, errorText)
                 If ID <= 0 Then
-                    MsgBox("Unable to send message to " & Usr & ": " & AdditionalData, MsgBoxStyle.Critical)
+                    MsgBox("Unable to send message to " & Usr & ": " & errorText, MsgBoxStyle.Critical)
                     ' On the first failed recipient, all uploaded files are removed and later
                     ' recipients are skipped. Recipients already sent keep their message.
                     For Each sfle As String In IDs

@@ -48,11 +48,9 @@ Public Class frmRecMessage
         Set(ByVal Value As String)
             lvFiles.lst.Items.Clear()
 
-            Dim tmpStr As String
             For Each item As String In Value.Split("@")
-                tmpStr = item
-                If Not tmpStr.Trim = "" Then
-                    AddAttachment(tmpStr)
+                If Not item.Trim = "" Then
+                    AddAttachment(item)
                 End If
             Next
         End Set
@@ -75,7 +73,6 @@ Public Class frmRecMessage
         Dim itm As New ListViewItem
         itm.Text = item.Split(";")(0)
         itm.SubItems.Add(item.Split(";")(1))
-        Dim ic As New clsIcon
         ImageList.ImageSize = New Size(16, 16)
         ImageList.TransparentColor = Color.Black
         ImageList.ColorDepth = ColorDepth.Depth32Bit
@@ -89,7 +86,6 @@ Public Class frmRecMessage
         Me.Cursor = Cursors.WaitCursor
         Dim strFile As String
         For Each item As ListViewItem In lvFiles.lst.Items
-            strFile = ""
             strFile = GetAttachment(item.SubItems(1).Text, item.Text)
             If strFile.Trim = "" Then
                 Me.Cursor = Cursors.Arrow
