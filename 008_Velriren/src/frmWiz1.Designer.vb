@@ -38,7 +38,7 @@ Partial Class frmWiz1
     Friend WithEvents picBackHover As System.Windows.Forms.PictureBox
     Friend WithEvents picBackNormal As System.Windows.Forms.PictureBox
     Friend WithEvents picBack As System.Windows.Forms.PictureBox
-    Friend WithEvents picFinishDisbled As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinishDisabled As System.Windows.Forms.PictureBox
     Friend WithEvents picNextDisabled As System.Windows.Forms.PictureBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents picBackDisabled As System.Windows.Forms.PictureBox
@@ -71,7 +71,7 @@ Partial Class frmWiz1
         Me.picBackHover = New System.Windows.Forms.PictureBox
         Me.picBackNormal = New System.Windows.Forms.PictureBox
         Me.picBack = New System.Windows.Forms.PictureBox
-        Me.picFinishDisbled = New System.Windows.Forms.PictureBox
+        Me.picFinishDisabled = New System.Windows.Forms.PictureBox
         Me.picNextDisabled = New System.Windows.Forms.PictureBox
         Me.picBackDisabled = New System.Windows.Forms.PictureBox
         Me.Label1 = New System.Windows.Forms.Label
@@ -94,7 +94,7 @@ Partial Class frmWiz1
         CType(Me.picBackHover, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picBackNormal, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picBack, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.picFinishDisbled, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFinishDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picNextDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picBackDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -356,16 +356,16 @@ Partial Class frmWiz1
         Me.picBack.TabIndex = 66
         Me.picBack.TabStop = False
         '
-        'picFinishDisbled
+        'picFinishDisabled
         '
-        Me.picFinishDisbled.Image = CType(resources.GetObject("picFinishDisbled.Image"), System.Drawing.Image)
-        Me.picFinishDisbled.Location = New System.Drawing.Point(520, 272)
-        Me.picFinishDisbled.Name = "picFinishDisbled"
-        Me.picFinishDisbled.Size = New System.Drawing.Size(75, 35)
-        Me.picFinishDisbled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.picFinishDisbled.TabIndex = 82
-        Me.picFinishDisbled.TabStop = False
-        Me.picFinishDisbled.Visible = False
+        Me.picFinishDisabled.Image = CType(resources.GetObject("picFinishDisabled.Image"), System.Drawing.Image)
+        Me.picFinishDisabled.Location = New System.Drawing.Point(520, 272)
+        Me.picFinishDisabled.Name = "picFinishDisabled"
+        Me.picFinishDisabled.Size = New System.Drawing.Size(75, 35)
+        Me.picFinishDisabled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picFinishDisabled.TabIndex = 82
+        Me.picFinishDisabled.TabStop = False
+        Me.picFinishDisabled.Visible = False
         '
         'picNextDisabled
         '
@@ -407,7 +407,7 @@ Partial Class frmWiz1
         Me.ClientSize = New System.Drawing.Size(690, 504)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.picFinishDisbled)
+        Me.Controls.Add(Me.picFinishDisabled)
         Me.Controls.Add(Me.picNextDisabled)
         Me.Controls.Add(Me.picBackDisabled)
         Me.Controls.Add(Me.picBackDown)
@@ -459,7 +459,7 @@ Partial Class frmWiz1
         CType(Me.picBackHover, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picBackNormal, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picBack, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.picFinishDisbled, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picFinishDisabled, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picNextDisabled, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picBackDisabled, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -122,7 +122,7 @@ Public Class frmWiz1
         If btnFinish.Enabled Then
             picFinish.Image = picFinishNormal.Image
         Else
-            picFinish.Image = picFinishDisbled.Image
+            picFinish.Image = picFinishDisabled.Image
         End If
         ' Disabling the picture stops its mouse handlers, which would otherwise replace the
         ' disabled image with the hover or normal one.

@@ -17,7 +17,7 @@ Partial Class frmWiz2
     Friend WithEvents lblPW As System.Windows.Forms.Label
     Friend WithEvents btnFinish As System.Windows.Forms.Button
     Friend WithEvents chkNewUser As System.Windows.Forms.CheckBox
-    Friend WithEvents lblDerviceType As System.Windows.Forms.Label
+    Friend WithEvents lblDeviceType As System.Windows.Forms.Label
     Friend WithEvents lblDeviceName As System.Windows.Forms.Label
     Friend WithEvents lblExample As System.Windows.Forms.Label
     Friend WithEvents lblLastName As System.Windows.Forms.Label
@@ -35,7 +35,7 @@ Partial Class frmWiz2
     Friend WithEvents picBackHover As System.Windows.Forms.PictureBox
     Friend WithEvents picBackNormal As System.Windows.Forms.PictureBox
     Friend WithEvents picBack As System.Windows.Forms.PictureBox
-    Friend WithEvents picFinishDisbled As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinishDisabled As System.Windows.Forms.PictureBox
     Friend WithEvents picFinishHover As System.Windows.Forms.PictureBox
     Friend WithEvents picFinishDown As System.Windows.Forms.PictureBox
     Friend WithEvents picFinishNormal As System.Windows.Forms.PictureBox
@@ -69,7 +69,7 @@ Partial Class frmWiz2
         Me.lblLastName = New System.Windows.Forms.Label
         Me.lblFirstName = New System.Windows.Forms.Label
         Me.lblExample = New System.Windows.Forms.Label
-        Me.lblDerviceType = New System.Windows.Forms.Label
+        Me.lblDeviceType = New System.Windows.Forms.Label
         Me.lblDeviceName = New System.Windows.Forms.Label
         Me.chkNewUser = New System.Windows.Forms.CheckBox
         Me.lblPW = New System.Windows.Forms.Label
@@ -87,7 +87,7 @@ Partial Class frmWiz2
         Me.picBackHover = New System.Windows.Forms.PictureBox
         Me.picBackNormal = New System.Windows.Forms.PictureBox
         Me.picBack = New System.Windows.Forms.PictureBox
-        Me.picFinishDisbled = New System.Windows.Forms.PictureBox
+        Me.picFinishDisabled = New System.Windows.Forms.PictureBox
         Me.picFinishHover = New System.Windows.Forms.PictureBox
         Me.picFinishDown = New System.Windows.Forms.PictureBox
         Me.picFinishNormal = New System.Windows.Forms.PictureBox
@@ -111,7 +111,7 @@ Partial Class frmWiz2
         CType(Me.picBackHover, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picBackNormal, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picBack, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.picFinishDisbled, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFinishDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picFinishHover, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picFinishDown, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picFinishNormal, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -203,15 +203,15 @@ Partial Class frmWiz2
         Me.lblExample.TabIndex = 21
         Me.lblExample.Text = "For example: Home, Work, etc..."
         '
-        'lblDerviceType
+        'lblDeviceType
         '
-        Me.lblDerviceType.Font = New System.Drawing.Font("Arial", 9.75!)
-        Me.lblDerviceType.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.lblDerviceType.Location = New System.Drawing.Point(163, 368)
-        Me.lblDerviceType.Name = "lblDerviceType"
-        Me.lblDerviceType.Size = New System.Drawing.Size(120, 24)
-        Me.lblDerviceType.TabIndex = 20
-        Me.lblDerviceType.Text = "Device type"
+        Me.lblDeviceType.Font = New System.Drawing.Font("Arial", 9.75!)
+        Me.lblDeviceType.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.lblDeviceType.Location = New System.Drawing.Point(163, 368)
+        Me.lblDeviceType.Name = "lblDeviceType"
+        Me.lblDeviceType.Size = New System.Drawing.Size(120, 24)
+        Me.lblDeviceType.TabIndex = 20
+        Me.lblDeviceType.Text = "Device type"
         '
         'lblDeviceName
         '
@@ -378,16 +378,16 @@ Partial Class frmWiz2
         Me.picBack.TabIndex = 52
         Me.picBack.TabStop = False
         '
-        'picFinishDisbled
+        'picFinishDisabled
         '
-        Me.picFinishDisbled.Image = CType(resources.GetObject("picFinishDisbled.Image"), System.Drawing.Image)
-        Me.picFinishDisbled.Location = New System.Drawing.Point(544, 264)
-        Me.picFinishDisbled.Name = "picFinishDisbled"
-        Me.picFinishDisbled.Size = New System.Drawing.Size(75, 35)
-        Me.picFinishDisbled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.picFinishDisbled.TabIndex = 79
-        Me.picFinishDisbled.TabStop = False
-        Me.picFinishDisbled.Visible = False
+        Me.picFinishDisabled.Image = CType(resources.GetObject("picFinishDisabled.Image"), System.Drawing.Image)
+        Me.picFinishDisabled.Location = New System.Drawing.Point(544, 264)
+        Me.picFinishDisabled.Name = "picFinishDisabled"
+        Me.picFinishDisabled.Size = New System.Drawing.Size(75, 35)
+        Me.picFinishDisabled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picFinishDisabled.TabIndex = 79
+        Me.picFinishDisabled.TabStop = False
+        Me.picFinishDisabled.Visible = False
         '
         'picFinishHover
         '
@@ -570,7 +570,7 @@ Partial Class frmWiz2
         Me.ControlBox = False
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.picFinishDisbled)
+        Me.Controls.Add(Me.picFinishDisabled)
         Me.Controls.Add(Me.picFinishHover)
         Me.Controls.Add(Me.picFinishDown)
         Me.Controls.Add(Me.picFinishNormal)
@@ -602,7 +602,7 @@ Partial Class frmWiz2
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnBack)
         Me.Controls.Add(Me.lblDeviceName)
-        Me.Controls.Add(Me.lblDerviceType)
+        Me.Controls.Add(Me.lblDeviceType)
         Me.Controls.Add(Me.lblExample)
         Me.Controls.Add(Me.lblFirstName)
         Me.Controls.Add(Me.lblPW)
@@ -623,7 +623,7 @@ Partial Class frmWiz2
         CType(Me.picBackHover, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picBackNormal, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picBack, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.picFinishDisbled, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picFinishDisabled, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picFinishHover, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picFinishDown, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picFinishNormal, System.ComponentModel.ISupportInitialize).EndInit()

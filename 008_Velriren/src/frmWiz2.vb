@@ -10,7 +10,7 @@ Public Class frmWiz2
     ''' Set on KeyDown and read on the KeyPress that follows for the same key. One flag is shared by
     ''' the username, password and device name boxes.
     ''' </summary>
-    Private IgnorKey As Boolean = False
+    Private IgnoreKey As Boolean = False
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -97,23 +97,23 @@ Public Class frmWiz2
 
                         '** 13/08/2007
                         Dim authsup As String = ""
-                        Dim t2 As New GLServer.Messages
+                        Dim server As New GLServer.Messages
                         Dim Pr As String = Config.Proxy
 
                         ' An empty proxy setting leaves the client's default proxy in place.
                         If Pr <> "" Then
                             Dim prox As New System.Net.WebProxy(Pr)
-                            t2.Proxy = prox
+                            server.Proxy = prox
                         End If
 
                         ' Timeout is in milliseconds. Each call can wait up to 20 seconds on the
                         ' UI thread, so a failing registration plus its retry can hold the form
                         ' for about 40 seconds.
-                        t2.Timeout = 20000
-                        t2.Url = Config.GLServerURL
+                        server.Timeout = 20000
+                        server.Url = Config.GLServerURL
                         Try
 
-                            If t2.RegisterNewUser(txtUsername.Text, txtPW.Text, txtDeviceName.Text, devicetypeid, txtFirstName.Text, txtLastName.Text, authsup) Then
+                            If server.RegisterNewUser(txtUsername.Text, txtPW.Text, txtDeviceName.Text, devicetypeid, txtFirstName.Text, txtLastName.Text, authsup) Then
                                 Me.Cursor = Cursors.Default
                                 Config.Username = txtUsername.Text
                                 Config.Password = txtPW.Text
@@ -145,7 +145,7 @@ Public Class frmWiz2
                             ' reported as a connection error. A registration the service rejects
                             ' is not retried.
                             Try
-                                If t2.RegisterNewUser(txtUsername.Text, txtPW.Text, txtDeviceName.Text, devicetypeid, txtFirstName.Text, txtLastName.Text, authsup) Then
+                                If server.RegisterNewUser(txtUsername.Text, txtPW.Text, txtDeviceName.Text, devicetypeid, txtFirstName.Text, txtLastName.Text, authsup) Then
                                     Me.Cursor = Cursors.Default
                                     Config.Username = txtUsername.Text
                                     Config.Password = txtPW.Text
@@ -185,20 +185,20 @@ Public Class frmWiz2
                     Dim authsup As String = ""
                     ' Same client setup as registration: optional proxy, 20 second timeout, and
                     ' URL from Config.
-                    Dim T2 As New GLServer.Messages
+                    Dim server As New GLServer.Messages
                     Dim pr As String = Config.Proxy
 
                     If pr <> "" Then
                         Dim prox As New System.Net.WebProxy(pr)
-                        T2.Proxy = prox
+                        server.Proxy = prox
                     End If
 
-                    T2.Timeout = 20000
-                    T2.Url = Config.GLServerURL
+                    server.Timeout = 20000
+                    server.Url = Config.GLServerURL
                     Try
                         ' Only username and password are sent. The device and name fields are
                         ' hidden in this mode and are ignored.
-                        If T2.AuthenticateUser(txtUsername.Text, txtPW.Text) Then
+                        If server.AuthenticateUser(txtUsername.Text, txtPW.Text) Then
                             Me.Cursor = Cursors.Default
                             ' Sign-in hides this step while frmWiz3 is shown. Visible is restored
                             ' when it returns.
@@ -286,7 +286,7 @@ Public Class frmWiz2
         If Not chkNewUser.Checked Then
             txtDeviceName.Visible = False
             lblDeviceName.Visible = False
-            lblDerviceType.Visible = False
+            lblDeviceType.Visible = False
             cmbDeviceType.Visible = False
             lblExample.Visible = False
             txtFirstName.Visible = False
@@ -296,7 +296,7 @@ Public Class frmWiz2
         Else
             txtDeviceName.Visible = True
             lblDeviceName.Visible = True
-            lblDerviceType.Visible = True
+            lblDeviceType.Visible = True
             cmbDeviceType.Visible = True
             lblExample.Visible = True
             txtFirstName.Visible = True
@@ -386,47 +386,47 @@ Public Class frmWiz2
     Private Sub txtDeviceName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' KeyValue is the key code, not the character. 65 to 90 are the letter keys in either
         ' case, 48 to 57 are the top-row digits, and 8 is Backspace. Keypad digits (96 to 105),
-        ' arrows and Delete fall outside these ranges and set IgnorKey.
+        ' arrows and Delete fall outside these ranges and set IgnoreKey.
         If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = 8 Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
-            IgnorKey = False
+            IgnoreKey = False
         Else
-            IgnorKey = True
+            IgnoreKey = True
         End If
     End Sub
 
     Private Sub txtDeviceName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' Setting Handled on KeyPress suppresses the character. KeyDown for the same key has
         ' already set the flag.
-        If IgnorKey Then
+        If IgnoreKey Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub txtUsername_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = 8 Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
-            IgnorKey = False
+            IgnoreKey = False
         Else
-            IgnorKey = True
+            IgnoreKey = True
         End If
     End Sub
 
     Private Sub txtUsername_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If IgnorKey Then
+        If IgnoreKey Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub txtPW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If IgnorKey Then
+        If IgnoreKey Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub txtPW_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = 8 Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
-            IgnorKey = False
+            IgnoreKey = False
         Else
-            IgnorKey = True
+            IgnoreKey = True
         End If
     End Sub
 
@@ -530,7 +530,7 @@ Public Class frmWiz2
         If btnFinish.Enabled Then
             picFinish.Image = picFinishNormal.Image
         Else
-            picFinish.Image = picFinishDisbled.Image
+            picFinish.Image = picFinishDisabled.Image
         End If
         picFinish.Enabled = btnFinish.Enabled
     End Sub

@@ -24,7 +24,7 @@ Partial Class frmWiz3
     Friend WithEvents btnFinish As System.Windows.Forms.Button
     Friend WithEvents lblDeviceName As System.Windows.Forms.Label
     Friend WithEvents lblExample As System.Windows.Forms.Label
-    Friend WithEvents lblDerviceType As System.Windows.Forms.Label
+    Friend WithEvents lblDeviceType As System.Windows.Forms.Label
     Friend WithEvents lblDeviceNameText As System.Windows.Forms.Label
     Friend WithEvents chkRightToLeft As System.Windows.Forms.CheckBox
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
@@ -50,7 +50,7 @@ Partial Class frmWiz3
     Friend WithEvents picBackHover As System.Windows.Forms.PictureBox
     Friend WithEvents picBackNormal As System.Windows.Forms.PictureBox
     Friend WithEvents picBack As System.Windows.Forms.PictureBox
-    Friend WithEvents picFinishDisbled As System.Windows.Forms.PictureBox
+    Friend WithEvents picFinishDisabled As System.Windows.Forms.PictureBox
     Friend WithEvents picNextDisabled As System.Windows.Forms.PictureBox
     Friend WithEvents chkAutoStart As System.Windows.Forms.CheckBox
     Friend WithEvents picBackDisabled As System.Windows.Forms.PictureBox
@@ -63,7 +63,7 @@ Partial Class frmWiz3
         Me.btnCancel = New System.Windows.Forms.Button
         Me.chkRightToLeft = New System.Windows.Forms.CheckBox
         Me.lblExample = New System.Windows.Forms.Label
-        Me.lblDerviceType = New System.Windows.Forms.Label
+        Me.lblDeviceType = New System.Windows.Forms.Label
         Me.lblDeviceNameText = New System.Windows.Forms.Label
         Me.lblDeviceName = New System.Windows.Forms.Label
         Me.Panel2 = New System.Windows.Forms.Panel
@@ -89,7 +89,7 @@ Partial Class frmWiz3
         Me.picBackHover = New System.Windows.Forms.PictureBox
         Me.picBackNormal = New System.Windows.Forms.PictureBox
         Me.picBack = New System.Windows.Forms.PictureBox
-        Me.picFinishDisbled = New System.Windows.Forms.PictureBox
+        Me.picFinishDisabled = New System.Windows.Forms.PictureBox
         Me.picNextDisabled = New System.Windows.Forms.PictureBox
         Me.picBackDisabled = New System.Windows.Forms.PictureBox
         Me.chkAutoStart = New System.Windows.Forms.CheckBox
@@ -113,7 +113,7 @@ Partial Class frmWiz3
         CType(Me.picBackHover, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picBackNormal, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picBack, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.picFinishDisbled, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFinishDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picNextDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picBackDisabled, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -181,16 +181,16 @@ Partial Class frmWiz3
         Me.lblExample.TabIndex = 26
         Me.lblExample.Text = "For example: Home, Work, etc..."
         '
-        'lblDerviceType
+        'lblDeviceType
         '
-        Me.lblDerviceType.AutoSize = True
-        Me.lblDerviceType.Font = New System.Drawing.Font("Arial", 9.75!)
-        Me.lblDerviceType.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.lblDerviceType.Location = New System.Drawing.Point(168, 280)
-        Me.lblDerviceType.Name = "lblDerviceType"
-        Me.lblDerviceType.Size = New System.Drawing.Size(75, 16)
-        Me.lblDerviceType.TabIndex = 25
-        Me.lblDerviceType.Text = "Device type"
+        Me.lblDeviceType.AutoSize = True
+        Me.lblDeviceType.Font = New System.Drawing.Font("Arial", 9.75!)
+        Me.lblDeviceType.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.lblDeviceType.Location = New System.Drawing.Point(168, 280)
+        Me.lblDeviceType.Name = "lblDeviceType"
+        Me.lblDeviceType.Size = New System.Drawing.Size(75, 16)
+        Me.lblDeviceType.TabIndex = 25
+        Me.lblDeviceType.Text = "Device type"
         '
         'lblDeviceNameText
         '
@@ -453,16 +453,16 @@ Partial Class frmWiz3
         Me.picBack.TabIndex = 80
         Me.picBack.TabStop = False
         '
-        'picFinishDisbled
+        'picFinishDisabled
         '
-        Me.picFinishDisbled.Image = CType(resources.GetObject("picFinishDisbled.Image"), System.Drawing.Image)
-        Me.picFinishDisbled.Location = New System.Drawing.Point(504, 264)
-        Me.picFinishDisbled.Name = "picFinishDisbled"
-        Me.picFinishDisbled.Size = New System.Drawing.Size(75, 35)
-        Me.picFinishDisbled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.picFinishDisbled.TabIndex = 100
-        Me.picFinishDisbled.TabStop = False
-        Me.picFinishDisbled.Visible = False
+        Me.picFinishDisabled.Image = CType(resources.GetObject("picFinishDisabled.Image"), System.Drawing.Image)
+        Me.picFinishDisabled.Location = New System.Drawing.Point(504, 264)
+        Me.picFinishDisabled.Name = "picFinishDisabled"
+        Me.picFinishDisabled.Size = New System.Drawing.Size(75, 35)
+        Me.picFinishDisabled.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.picFinishDisabled.TabIndex = 100
+        Me.picFinishDisabled.TabStop = False
+        Me.picFinishDisabled.Visible = False
         '
         'picNextDisabled
         '
@@ -506,7 +506,7 @@ Partial Class frmWiz3
         Me.ClientSize = New System.Drawing.Size(690, 504)
         Me.ControlBox = False
         Me.Controls.Add(Me.chkAutoStart)
-        Me.Controls.Add(Me.picFinishDisbled)
+        Me.Controls.Add(Me.picFinishDisabled)
         Me.Controls.Add(Me.picNextDisabled)
         Me.Controls.Add(Me.picBackDisabled)
         Me.Controls.Add(Me.picFinishHover)
@@ -535,7 +535,7 @@ Partial Class frmWiz3
         Me.Controls.Add(Me.btnBack)
         Me.Controls.Add(Me.btnNext)
         Me.Controls.Add(Me.btnFinish)
-        Me.Controls.Add(Me.lblDerviceType)
+        Me.Controls.Add(Me.lblDeviceType)
         Me.Controls.Add(Me.lblExample)
         Me.Controls.Add(Me.chkRightToLeft)
         Me.Controls.Add(Me.lblDeviceNameText)
@@ -567,7 +567,7 @@ Partial Class frmWiz3
         CType(Me.picBackHover, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picBackNormal, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picBack, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.picFinishDisbled, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picFinishDisabled, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picNextDisabled, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picBackDisabled, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class frmWiz3
 
-    Private IgnorKey As Boolean = False
+    Private IgnoreKey As Boolean = False
     ''' <summary>
     ''' Load reads this, so the caller must set it before the form is shown.
     ''' </summary>
@@ -53,7 +53,7 @@ Public Class frmWiz3
         ' new-device inputs are hidden and the saved name is preselected at index 0.
         If Config.DeviceDescription.Trim = "" = False Then
             lblDeviceName.Visible = False
-            lblDerviceType.Visible = False
+            lblDeviceType.Visible = False
 
             cmbDeviceName.cmb.Items.Add(Config.DeviceDescription)
             cmbDeviceName.cmb.SelectedIndex = 0
@@ -66,20 +66,20 @@ Public Class frmWiz3
         End If
 
         If IsNewUser = False Then
-            Dim s As New GLServer.Messages
+            Dim server As New GLServer.Messages
             If Config.Proxy <> "" Then
                 Dim WebProxy As System.Net.WebProxy = New System.Net.WebProxy(Config.Proxy)
-                s.Proxy = WebProxy
+                server.Proxy = WebProxy
             End If
             ' The timeout is in milliseconds, so each server call waits at most 20 seconds.
-            s.Timeout = 20000
-            s.Url = Config.GLServerURL
+            server.Timeout = 20000
+            server.Url = Config.GLServerURL
             Dim myDS As New DataSet
 
             ' On failure myDS stays the empty DataSet made above, so the Tables.Count check below
             ' skips filling the list.
             Try
-                myDS = s.GetAllDevices(Config.Username)
+                myDS = server.GetAllDevices(Config.Username)
             Catch ex As Exception
                 MsgBox("Unable to get the devices list", MsgBoxStyle.Critical)
             End Try
@@ -123,13 +123,13 @@ Public Class frmWiz3
         txtDeviceName.Text = formatText(txtDeviceName.Text)
         ' A typed name wins over a pick in the existing-computer list.
         If txtDeviceName.Text.Trim = "" = False Then
-            Dim s As New GLServer.Messages
+            Dim server As New GLServer.Messages
             If Config.Proxy <> "" Then
                 Dim WebProxy As System.Net.WebProxy = New System.Net.WebProxy(Config.Proxy)
-                s.Proxy = WebProxy
+                server.Proxy = WebProxy
             End If
-            s.Timeout = 20000
-            s.Url = Config.GLServerURL
+            server.Timeout = 20000
+            server.Url = Config.GLServerURL
             Dim myDS As New DataSet
             Dim errMsg As String = ""
             Dim devType As Short
@@ -146,7 +146,7 @@ Public Class frmWiz3
                     devType = 2
             End Select
             Try
-                If s.RegisterDevice(Config.Username, txtDeviceName.Text, devType, 1, errMsg) = False Then
+                If server.RegisterDevice(Config.Username, txtDeviceName.Text, devType, 1, errMsg) = False Then
                     MsgBox("Unable to register this device name. Please select a different one", MsgBoxStyle.Critical)
                     ' Returns before anything is assigned or saved.
                     Exit Sub
@@ -175,7 +175,6 @@ Public Class frmWiz3
         Config.ChatAlwaysOnTop = False
         Config.ChatEnableSound = True
         Config.ChatPopWhenNewMSGArrive = True
-        Config.DeviceDescription = Config.DeviceDescription
         ' The designer leaves chkAutoStart hidden and checked, so this stores True unless code
         ' changes its state.
         Config.AutoStartWithWindows = chkAutoStart.Checked
@@ -192,14 +191,14 @@ Public Class frmWiz3
     Private Sub txtDeviceName_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyValue > 64 AndAlso e.KeyValue < 91 OrElse e.KeyValue = 8 Then
-            IgnorKey = False
+            IgnoreKey = False
         Else
-            IgnorKey = True
+            IgnoreKey = True
         End If
     End Sub
 
     Private Sub txtDeviceName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If IgnorKey = True Then
+        If IgnoreKey = True Then
             e.Handled = True
         End If
     End Sub
@@ -262,7 +261,7 @@ Public Class frmWiz3
         If btnFinish.Enabled = True Then
             picFinish.Image = picFinishNormal.Image
         Else
-            picFinish.Image = picFinishDisbled.Image
+            picFinish.Image = picFinishDisabled.Image
         End If
         picFinish.Enabled = btnFinish.Enabled
     End Sub
