@@ -24,7 +24,7 @@ Partial Class frmMainChat
     Friend WithEvents ILMain As System.Windows.Forms.ImageList
     Friend WithEvents imglist_action As System.Windows.Forms.ImageList
     Friend WithEvents mnuToolsAlwaysOnTop As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuToolsShowWhenMessageArraive As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuToolsShowWhenMessageArrive As System.Windows.Forms.MenuItem
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents mnuView As System.Windows.Forms.MenuItem
@@ -80,7 +80,7 @@ Partial Class frmMainChat
         Me.mnuTools = New System.Windows.Forms.MenuItem
         Me.mnuToolsOptions = New System.Windows.Forms.MenuItem
         Me.mnuToolsAlwaysOnTop = New System.Windows.Forms.MenuItem
-        Me.mnuToolsShowWhenMessageArraive = New System.Windows.Forms.MenuItem
+        Me.mnuToolsShowWhenMessageArrive = New System.Windows.Forms.MenuItem
         Me.mnuToolsPlaySound = New System.Windows.Forms.MenuItem
         Me.mnuView = New System.Windows.Forms.MenuItem
         Me.mnuViewRTL = New System.Windows.Forms.MenuItem
@@ -188,7 +188,7 @@ Partial Class frmMainChat
         'mnuTools
         '
         Me.mnuTools.Index = 1
-        Me.mnuTools.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuToolsOptions, Me.mnuToolsAlwaysOnTop, Me.mnuToolsShowWhenMessageArraive, Me.mnuToolsPlaySound})
+        Me.mnuTools.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuToolsOptions, Me.mnuToolsAlwaysOnTop, Me.mnuToolsShowWhenMessageArrive, Me.mnuToolsPlaySound})
         Me.mnuTools.Text = "Tools"
         '
         'mnuToolsOptions
@@ -201,11 +201,11 @@ Partial Class frmMainChat
         Me.mnuToolsAlwaysOnTop.Index = 1
         Me.mnuToolsAlwaysOnTop.Text = "Always on top"
         '
-        'mnuToolsShowWhenMessageArraive
+        'mnuToolsShowWhenMessageArrive
         '
-        Me.mnuToolsShowWhenMessageArraive.Checked = True
-        Me.mnuToolsShowWhenMessageArraive.Index = 2
-        Me.mnuToolsShowWhenMessageArraive.Text = "Show when msg arrive"
+        Me.mnuToolsShowWhenMessageArrive.Checked = True
+        Me.mnuToolsShowWhenMessageArrive.Index = 2
+        Me.mnuToolsShowWhenMessageArrive.Text = "Show when msg arrive"
         '
         'mnuToolsPlaySound
         '

@@ -155,7 +155,7 @@ Public Class frmMainChat
         mnuToolsAlwaysOnTop.Checked = Config.ChatAlwaysOnTop
         Me.AlwaysOnTop = Config.ChatAlwaysOnTop
 
-        mnuToolsShowWhenMessageArraive.Checked = Config.ChatPopWhenNewMSGArrive
+        mnuToolsShowWhenMessageArrive.Checked = Config.ChatPopWhenNewMSGArrive
         PopOnNewMessageArrival = Config.ChatPopWhenNewMSGArrive
 
         mnuViewRTL.Checked = Config.RTL
@@ -328,7 +328,7 @@ Public Class frmMainChat
             Me.CheckItemsAccordingToTextBox()
         End If
 
-        If mnuToolsShowWhenMessageArraive.Checked = True And msgHasToBeShownInEmail = True Then
+        If mnuToolsShowWhenMessageArrive.Checked = True And msgHasToBeShownInEmail = True Then
             If Not Me.WindowState = FormWindowState.Minimized Then
                 ShowMe()
             Else
@@ -539,10 +539,10 @@ Public Class frmMainChat
     End Sub
 
     Private Sub mnuToolsAlwaysOnTop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsAlwaysOnTop.Click
-        mnuToolsShowWhenMessageArraive.Checked = False
+        mnuToolsShowWhenMessageArrive.Checked = False
         mnuToolsAlwaysOnTop.Checked = Not mnuToolsAlwaysOnTop.Checked
         Me.AlwaysOnTop = mnuToolsAlwaysOnTop.Checked
-        mnuToolsShowWhenMessageArraive.Checked = False
+        mnuToolsShowWhenMessageArrive.Checked = False
 
     End Sub
 
@@ -551,12 +551,12 @@ Public Class frmMainChat
         Me.Close()
     End Sub
 
-    Private Sub mnuToolsShowWhenMessageArraive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsShowWhenMessageArraive.Click
+    Private Sub mnuToolsShowWhenMessageArrive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolsShowWhenMessageArrive.Click
 
         mnuToolsAlwaysOnTop.Checked = False
-        mnuToolsShowWhenMessageArraive.Checked = Not mnuToolsShowWhenMessageArraive.Checked
+        mnuToolsShowWhenMessageArrive.Checked = Not mnuToolsShowWhenMessageArrive.Checked
         Me.AlwaysOnTop = False
-        Me.PopOnNewMessageArrival = mnuToolsShowWhenMessageArraive.Checked
+        Me.PopOnNewMessageArrival = mnuToolsShowWhenMessageArrive.Checked
 
     End Sub
 

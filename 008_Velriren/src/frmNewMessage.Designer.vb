@@ -41,7 +41,7 @@ Partial Class frmNewMessage
     Friend WithEvents picSendHover As System.Windows.Forms.PictureBox
     Friend WithEvents picSendDown As System.Windows.Forms.PictureBox
     Friend WithEvents picSendNormal As System.Windows.Forms.PictureBox
-    Friend WithEvents cmsAttchments As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmsAttachments As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents miRemove As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents picSend As System.Windows.Forms.PictureBox
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -74,7 +74,7 @@ Partial Class frmNewMessage
         Me.picSendDown = New System.Windows.Forms.PictureBox
         Me.picSendNormal = New System.Windows.Forms.PictureBox
         Me.picSend = New System.Windows.Forms.PictureBox
-        Me.cmsAttchments = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.cmsAttachments = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.miRemove = New System.Windows.Forms.ToolStripMenuItem
         Me.Panel2.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -89,7 +89,7 @@ Partial Class frmNewMessage
         CType(Me.picSendDown, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picSendNormal, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picSend, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.cmsAttchments.SuspendLayout()
+        Me.cmsAttachments.SuspendLayout()
         Me.SuspendLayout()
         '
         'ContextMenu1
@@ -356,11 +356,11 @@ Partial Class frmNewMessage
         Me.picSend.TabIndex = 55
         Me.picSend.TabStop = False
         '
-        'cmsAttchments
+        'cmsAttachments
         '
-        Me.cmsAttchments.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.miRemove})
-        Me.cmsAttchments.Name = "cmsAttchments"
-        Me.cmsAttchments.Size = New System.Drawing.Size(114, 26)
+        Me.cmsAttachments.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.miRemove})
+        Me.cmsAttachments.Name = "cmsAttachments"
+        Me.cmsAttachments.Size = New System.Drawing.Size(114, 26)
         '
         'miRemove
         '
@@ -411,7 +411,7 @@ Partial Class frmNewMessage
         CType(Me.picSendDown, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picSendNormal, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picSend, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.cmsAttchments.ResumeLayout(False)
+        Me.cmsAttachments.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -288,7 +288,7 @@ Public Class frmNewMessage
         txtSubject.txt.RightToLeft = txtBody.txt.RightToLeft
         txtTo.txt.RightToLeft = txtBody.txt.RightToLeft
         lvFiles.lst.RightToLeft = txtBody.txt.RightToLeft
-        lvFiles.lst.ContextMenuStrip = cmsAttchments
+        lvFiles.lst.ContextMenuStrip = cmsAttachments
         ' AddAttachment switches the view to List once the first file is added.
         lvFiles.lst.View = View.Details
     End Sub

@@ -42,10 +42,10 @@ Public Class ChatTests
                 Assert.True(Config.Load())
                 Assert.False(Config.ChatEnableSound)
                 Assert.True(Config.ChatAlwaysOnTop)
-                chat.mnuToolsShowWhenMessageArraive.PerformClick()
+                chat.mnuToolsShowWhenMessageArrive.PerformClick()
                 Config.ChatPopWhenNewMSGArrive = False
                 Assert.True(Config.Load())
-                Assert.True(chat.mnuToolsShowWhenMessageArraive.Checked)
+                Assert.True(chat.mnuToolsShowWhenMessageArrive.Checked)
                 Assert.True(Config.ChatPopWhenNewMSGArrive)
                 Assert.False(Config.ChatAlwaysOnTop)
                 Assert.True(focusMoved)
