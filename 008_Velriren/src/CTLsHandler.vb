@@ -110,7 +110,7 @@ Public Class CTLsHandler
         Dim fstrm As IO.FileStream = file.OpenRead
         Dim len As Integer = file.Length
         Dim Bytes(file.Length) As Byte
-        Dim n As Int32 = fstrm.Read(Bytes, 0, len)
+        fstrm.Read(Bytes, 0, len)
         ' Closed before the load, which throws for a file that is no assembly.
         fstrm.Close()
         asm = Assembly.Load(Bytes)

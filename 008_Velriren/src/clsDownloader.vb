@@ -52,8 +52,8 @@ Public Class clsDownloader
         'Get the response to the request 
         Try
 
-            Dim sender As System.Net.WebRequest = System.Net.WebRequest.Create(sURL)
-            rp = sender.GetResponse()
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(sURL)
+            rp = request.GetResponse()
 
             Dim iStream As IO.Stream = rp.GetResponseStream()
             ' ContentLength is -1 when the server sends no length, so handlers must allow for

@@ -31,8 +31,7 @@ Public Class clsUploader
         Catch IOEX As System.IO.IOException
             Throw IOEX
         End Try
-        Dim URI As String = URL
-        Dim serverUri As New Uri(URI)
+        Dim serverUri As New Uri(URL)
         Dim hwrequest As HttpWebRequest = WebRequest.Create(serverUri)
         hwrequest.Method = "PUT"
         hwrequest.SendChunked = True
@@ -59,7 +58,6 @@ Public Class clsUploader
             Throw (webex)
         Finally
             If hwrResponse IsNot Nothing Then
-                Dim s As System.Net.HttpStatusCode = hwrResponse.StatusCode
                 hwrResponse.Close()
             End If
         End Try
@@ -92,7 +90,7 @@ Public Class clsUploader
             ' The caller's stream is left open here. The file-name overload closes its own stream.
             Dim barr() As Byte = br.ReadBytes(br.BaseStream.Length)
             Srv.UploadFile(barr, URL.Split("/")(URL.Split("/").Length - 1))
-        Catch geex As Exception
+        Catch ex As Exception
 
             Return False
 
@@ -123,7 +121,7 @@ Public Class clsUploader
             ' The file stream is closed in Finally whether or not the upload succeeds.
             Return Upload(strm, URL)
 
-        Catch geex As Exception
+        Catch ex As Exception
 
 
         Finally
@@ -150,8 +148,7 @@ Public Class clsUploader
             MessageBox.Show(IOEX.ToString(), "File open failed")
             Return False
         End Try
-        Dim URI As String = URL
-        Dim serverUri As New Uri(URI)
+        Dim serverUri As New Uri(URL)
         Dim hwrequest As HttpWebRequest = WebRequest.Create(serverUri)
         hwrequest.Method = "PUT"
         hwrequest.SendChunked = True
@@ -178,7 +175,6 @@ Public Class clsUploader
             Throw (webex)
         Finally
             If hwrResponse IsNot Nothing Then
-                Dim s As System.Net.HttpStatusCode = hwrResponse.StatusCode
                 hwrResponse.Close()
             End If
         End Try

@@ -50,8 +50,7 @@ Public Class clsWaveOut
     ''' blocks until the sound ends.
     ''' </summary>
     Public Function PlayWav(ByVal strPath As String, ByVal sndVal As sndConst)
-        Dim i As Long
-        i = sndPlaySound(strPath, sndVal)
+        sndPlaySound(strPath, sndVal)
     End Function
 
     ''' <summary>

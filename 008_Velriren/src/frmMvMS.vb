@@ -43,16 +43,16 @@ Public Class frmMvMS
     Private Sub StopRecorder()
         RecorderObj.Stop()
         ' Upload recorded sound to the server 
-        Dim Temp As New clsUploader
+        Dim uploader As New clsUploader
 
         ' The machine name plus the current ticks keeps file names distinct between machines and
         ' between recordings.
         Dim fn As String = Environment.MachineName & Now.Ticks & ".wav"
         Try
-            Temp.Upload(RecorderObj.RecordedStream, fn)
+            uploader.Upload(RecorderObj.RecordedStream, fn)
         Catch ex As System.Exception
             MsgBox("Can not send message: " & ex.Message, MsgBoxStyle.Critical)
-            Temp = Nothing
+            uploader = Nothing
             Me.Close()
             Exit Sub
         End Try
@@ -67,7 +67,7 @@ Public Class frmMvMS
             MsgBox("Unable to send message to " & selectedUser & ": " & err, MsgBoxStyle.Critical)
         End If
 
-        Temp = Nothing
+        uploader = Nothing
         ' Close form 
         Me.Close()
     End Sub
