@@ -47,8 +47,8 @@ Public Class frmConfig
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        ' A return of 1 is OK. Cancel leaves the dialog open with its edits.
-        If MsgBox("Close and discard changes?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question) = 1 Then
+        ' Cancel leaves the dialog open with its edits.
+        If MsgBox("Close and discard changes?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question) = MsgBoxResult.Ok Then
             Me.Close()
         End If
     End Sub

@@ -385,9 +385,9 @@ Public Class frmWiz2
 
     Private Sub txtDeviceName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' KeyValue is the key code, not the character. 65 to 90 are the letter keys in either
-        ' case, 48 to 57 are the top-row digits, and 8 is Backspace. Keypad digits (96 to 105),
+        ' case, 48 to 57 are the top-row digits, and Backspace passes too. Keypad digits (96 to 105),
         ' arrows and Delete fall outside these ranges and set IgnoreKey.
-        If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = 8 Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
+        If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = Keys.Back Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
             IgnoreKey = False
         Else
             IgnoreKey = True
@@ -403,7 +403,7 @@ Public Class frmWiz2
     End Sub
 
     Private Sub txtUsername_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = 8 Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
+        If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = Keys.Back Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
             IgnoreKey = False
         Else
             IgnoreKey = True
@@ -423,7 +423,7 @@ Public Class frmWiz2
     End Sub
 
     Private Sub txtPW_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = 8 Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
+        If ((e.KeyValue > 64 And e.KeyValue < 91) Or e.KeyValue = Keys.Back Or (e.KeyValue > 47 And e.KeyValue < 58)) Then
             IgnoreKey = False
         Else
             IgnoreKey = True

@@ -190,7 +190,7 @@ Public Class frmWiz3
 
     Private Sub txtDeviceName_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
-        If e.KeyValue > 64 AndAlso e.KeyValue < 91 OrElse e.KeyValue = 8 Then
+        If e.KeyValue > 64 AndAlso e.KeyValue < 91 OrElse e.KeyValue = Keys.Back Then
             IgnoreKey = False
         Else
             IgnoreKey = True
