@@ -739,13 +739,3 @@ Namespace GLServer
     Public Delegate Sub hasMessagesCompletedEventHandler(ByVal sender As Object, ByVal e As hasMessagesCompletedEventArgs)
     
 End Namespace
-
-Namespace GamesServer
-    ''' <summary>
-    ''' This delegate lives in Velriren.GamesServer, so GetAvailableGamesCompletedEventArgs resolves
-    ''' in that namespace, not in Velriren.GLServer.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
-    Public Delegate Sub GetAvailableGamesCompletedEventHandler(ByVal sender As Object, ByVal e As GetAvailableGamesCompletedEventArgs)
-    
-End Namespace

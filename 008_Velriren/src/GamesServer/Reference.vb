@@ -148,4 +148,7 @@ Namespace GamesServer
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetAvailableGamesCompletedEventHandler(ByVal sender As Object, ByVal e As GetAvailableGamesCompletedEventArgs)
 End Namespace
