@@ -26,11 +26,11 @@ Public Class frmMainChat
         Public Function SetColor() As Color
             Dim Red, Green, Blue As Integer
             Randomize()
-            Red = Int((141 * Rnd()) + 10)
+            Red = Int(((UpperBound - LowerBound + 1) * Rnd()) + LowerBound)
             Randomize()
-            Green = Int((141 * Rnd()) + 10)
+            Green = Int(((UpperBound - LowerBound + 1) * Rnd()) + LowerBound)
             Randomize()
-            Blue = Int((141 * Rnd()) + 10)
+            Blue = Int(((UpperBound - LowerBound + 1) * Rnd()) + LowerBound)
             Return Color.FromArgb(Red, Green, Blue)
         End Function
 
