@@ -58,12 +58,12 @@ Public Class frmMvMS
         End Try
 
         ' On Success : Send message to the desired user :
-        Dim err, Attachments(0) As String
-        Attachments(0) = ""
+        Dim err, Body(0) As String
+        Body(0) = ""
         Dim Files(0) As String
         Files(0) = fn
         ' A result of zero or less means failure, with the reason in err.
-        If mdlHelper.SendMessage(GLServer.MessageTypeEnum.SvMS, Me.selectedUser, "Voice message", Attachments, Files, err) <= 0 Then
+        If mdlHelper.SendMessage(GLServer.MessageTypeEnum.SvMS, Me.selectedUser, "Voice message", Body, Files, err) <= 0 Then
             MsgBox("Unable to send message to " & selectedUser & ": " & err, MsgBoxStyle.Critical)
         End If
 

@@ -66,11 +66,7 @@ Public Class frmPleaseWait
         If e.Button = MouseButtons.Left Then MainForm.AnimateMaximizing()
     End Sub
 
-    Private Sub mnuIconShow_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
-    End Sub
-
-    Private Sub mnuIconShow_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIconShow.Click
+    Private Sub mnuIconShow_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIconShow.Click
         NotifyIcon1_MouseClick(sender, New System.Windows.Forms.MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 
