@@ -69,7 +69,8 @@ Public Class frmMain
     ''' AnimateMinimizing.
     ''' </summary>
     Public Sub AnimateMaximizing()
-        Me.Size = New Size(10, 10)
+        ' A minimised window would come back at a size set now, so it is restored at its own size.
+        If Me.WindowState <> FormWindowState.Minimized Then Me.Size = New Size(10, 10)
         Me.WindowState = FormWindowState.Normal
         Me.Show()
         Do While Me.Width < FullSize.Width Or Me.Height < FullSize.Height
